@@ -1,0 +1,57 @@
+Partial Class frmRashi
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tlpMain As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents lblCurrentVersion As System.Windows.Forms.Label
+    Friend WithEvents tabMain As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents dtgManuyList As System.Windows.Forms.DataGridView
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents dtgHoledet As System.Windows.Forms.DataGridView
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents tlpPratim As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents btnManEdit As System.Windows.Forms.Button
+    Friend WithEvents lblShemChoose As System.Windows.Forms.Label
+    Friend WithEvents lblMin As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents lblBdate As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents lblAge As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txtHistory As System.Windows.Forms.TextBox
+    Friend WithEvents lblEmail As System.Windows.Forms.LinkLabel
+    Friend WithEvents btnDelete As System.Windows.Forms.Button
+    Friend WithEvents btnManAddNew As System.Windows.Forms.Button
+    Friend WithEvents tlpTmunot As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents pic5 As System.Windows.Forms.PictureBox
+    Friend WithEvents btnPic5 As System.Windows.Forms.Button
+    Friend WithEvents pic2 As System.Windows.Forms.PictureBox
+    Friend WithEvents btnPic2 As System.Windows.Forms.Button
+    Friend WithEvents pic1 As System.Windows.Forms.PictureBox
+    Friend WithEvents btnPicMain As System.Windows.Forms.Button
+    Friend WithEvents picMain As System.Windows.Forms.PictureBox
+    Friend WithEvents btnPic1 As System.Windows.Forms.Button
+    Friend WithEvents pic3 As System.Windows.Forms.PictureBox
+    Friend WithEvents btnPic3 As System.Windows.Forms.Button
+    Friend WithEvents pic4 As System.Windows.Forms.PictureBox
+    Friend WithEvents btnPic4 As System.Windows.Forms.Button
+    Friend WithEvents pic10 As System.Windows.Forms.PictureBox
+    Friend WithEvents btnPic10 As System.Windows.Forms.Button
+    Friend WithEvents pic9 As System.Windows.Forms.PictureBox
+    Friend WithEvents btnPic9 As System.Windows.Forms.Button
+    Friend WithEvents btnPic8 As System.Windows.Forms.Button
+    Friend WithEvents pic8 As System.Windows.Forms.PictureBox
+    Friend WithEvents pic7 As System.Windows.Forms.PictureBox
+    Friend WithEvents btnPic7 As System.Windows.Forms.Button
+    Friend WithEvents btnPic6 As System.Windows.Forms.Button
+    Friend WithEvents pic6 As System.Windows.Forms.PictureBox
+    Friend WithEvents tlpHorim As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lblMotherBdate As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents lblFatherBdate As System.Windows.Forms.Label
+    Friend WithEvents lblMotherName As System.Windows.Forms.Label
+    Friend WithEvents btnMother As System.Windows.Forms.Button
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+End Class
