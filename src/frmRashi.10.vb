@@ -476,9 +476,9 @@ Partial Public Class frmRashi
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows = MaxRows - 1
         ' Column 4 is a file name relative to the pics folder. For example, "x.jpg" loads
-        ' App_Path() & "\pics\x.jpg". Rows(0) takes the first 'Main' row, and with no such row
+        ' App_Path() & "/Pics/x.jpg". Rows(0) takes the first 'Main' row, and with no such row
         ' this line throws.
-        picAch1.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picAch1.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         ' Zoom scales the image to fit the box and keeps its aspect ratio.
         picAch1.SizeMode = PictureBoxSizeMode.Zoom
         picAch1.Visible = True
@@ -510,7 +510,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch1.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch1.Load(App_Path() & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch1.SizeMode = PictureBoxSizeMode.Zoom
         picAch1.Visible = True
         con.Close()
@@ -539,7 +539,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch2.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch2.Load(App_Path() & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch2.SizeMode = PictureBoxSizeMode.Zoom
         picAch2.Visible = True
         con.Close()

@@ -62,7 +62,7 @@ Partial Public Class frmRashi
         ' path. With no Main row, Rows(0) throws. With a missing file, Load throws.
         MaxRows = MaxRows - 1  'set maxrows = to last record
         'load the picture of the selected person from the picture table - uses first record for each member
-        picAch1.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch1.Load(App_Path() & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         ' Reached only if Load succeeded. Zoom scales the image to fit the box and keeps its
         ' aspect ratio.
         picAch1.SizeMode = PictureBoxSizeMode.Zoom
@@ -98,7 +98,7 @@ Partial Public Class frmRashi
         MaxRows = ds.Tables("achPicture").Rows.Count  'get total number of pictures for the user
         MaxRows = MaxRows - 1  'set maxrows = to last record
         'load the picture of the selected person from the picture table - uses first record for each member
-        picAch2.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch2.Load(App_Path() & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch2.SizeMode = PictureBoxSizeMode.Zoom
         picAch2.Visible = True
         con.Close()  'close sql connection
@@ -127,7 +127,7 @@ Partial Public Class frmRashi
         MaxRows = ds.Tables("achPicture").Rows.Count  'get total number of Main pictures for the user
         MaxRows = MaxRows - 1  'set maxrows = to last record
         'load the picture of the selected person from the picture table - uses first record for each member
-        picAch3.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch3.Load(App_Path() & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch3.SizeMode = PictureBoxSizeMode.Zoom
         picAch3.Visible = True
         con.Close()  'close sql connection
@@ -165,7 +165,7 @@ Partial Public Class frmRashi
         MaxRows = ds.Tables("achPicture").Rows.Count  'get total number of Main pictures for the user
         MaxRows = MaxRows - 1  'set maxrows = to last record
         'load the picture of the selected person from the picture table - uses first record for each member
-        picAch1.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch1.Load(App_Path() & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch1.SizeMode = PictureBoxSizeMode.Zoom
         picAch1.Visible = True
         con.Close()  'close sql connection
@@ -194,7 +194,7 @@ Partial Public Class frmRashi
         MaxRows = ds.Tables("achPicture").Rows.Count  'get total number of Main pictures for the user
         MaxRows = MaxRows - 1  'set maxrows = to last record
         'load the picture of the selected person from the picture table - uses first record for each member
-        picAch2.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch2.Load(App_Path() & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch2.SizeMode = PictureBoxSizeMode.Zoom
         picAch2.Visible = True
         con.Close()  'close sql connection
@@ -223,7 +223,7 @@ Partial Public Class frmRashi
         MaxRows = ds.Tables("achPicture").Rows.Count  'get total number of Main pictures for the user
         MaxRows = MaxRows - 1  'set maxrows = to last record
         'load the picture of the selected person from the picture table - uses first record for each member
-        picAch3.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch3.Load(App_Path() & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch3.SizeMode = PictureBoxSizeMode.Zoom
         picAch3.Visible = True
         con.Close()  'close sql connection
@@ -252,7 +252,7 @@ Partial Public Class frmRashi
         MaxRows = ds.Tables("achPicture").Rows.Count  'get total number of Main pictures for the user
         MaxRows = MaxRows - 1  'set maxrows = to last record
         'load the picture of the selected person from the picture table - uses first record for each member
-        picAch4.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch4.Load(App_Path() & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch4.SizeMode = PictureBoxSizeMode.Zoom
         picAch4.Visible = True
         con.Close()  'close sql connection
@@ -288,7 +288,7 @@ Partial Public Class frmRashi
         MaxRows = ds.Tables("achPicture").Rows.Count  'get total number of Main pictures for the user
         MaxRows = MaxRows - 1  'set maxrows = to last record
         'load the picture of the selected person from the picture table - uses first record for each member
-        picAch1.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch1.Load(App_Path() & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch1.SizeMode = PictureBoxSizeMode.Zoom
         picAch1.Visible = True
         con.Close()  'close sql connection
@@ -317,7 +317,7 @@ Partial Public Class frmRashi
         MaxRows = ds.Tables("achPicture").Rows.Count  'get total number of Main pictures for the user
         MaxRows = MaxRows - 1  'set maxrows = to last record
         'load the picture of the selected person from the picture table - uses first record for each member
-        picAch2.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch2.Load(App_Path() & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch2.SizeMode = PictureBoxSizeMode.Zoom
         picAch2.Visible = True
         con.Close()  'close sql connection
@@ -346,7 +346,7 @@ Partial Public Class frmRashi
         MaxRows = ds.Tables("achPicture").Rows.Count  'get total number of Main pictures for the user
         MaxRows = MaxRows - 1  'set maxrows = to last record
         'load the picture of the selected person from the picture table - uses first record for each member
-        picAch3.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch3.Load(App_Path() & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch3.SizeMode = PictureBoxSizeMode.Zoom
         picAch3.Visible = True
         con.Close()  'close sql connection
@@ -375,7 +375,7 @@ Partial Public Class frmRashi
         MaxRows = ds.Tables("achPicture").Rows.Count  'get total number of Main pictures for the user
         MaxRows = MaxRows - 1  'set maxrows = to last record
         'load the picture of the selected person from the picture table - uses first record for each member
-        picAch4.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch4.Load(App_Path() & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch4.SizeMode = PictureBoxSizeMode.Zoom
         picAch4.Visible = True
         con.Close()  'close sql connection
@@ -404,7 +404,7 @@ Partial Public Class frmRashi
         MaxRows = ds.Tables("achPicture").Rows.Count  'get total number of Main pictures for the user
         MaxRows = MaxRows - 1  'set maxrows = to last record
         'load the picture of the selected person from the picture table - uses first record for each member
-        picAch5.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch5.Load(App_Path() & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch5.SizeMode = PictureBoxSizeMode.Zoom
         picAch5.Visible = True
         con.Close()  'close sql connection

@@ -49,7 +49,7 @@ Partial Public Class frmRashi
         ' Item(4) of tblPics is a file name relative to the pics folder under Variables.App_Path.
         ' The photo comes from Rows(0), the first Main row, not the last row as for the names.
         ' Load reads the file at once and throws if no Main row exists or the file is not there.
-        picAch1.Load(Variables.App_Path & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch1.Load(Variables.App_Path & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         ' Zoom fits the whole photo into the box while keeping its aspect ratio.
         picAch1.SizeMode = PictureBoxSizeMode.Zoom
         ' The box is made visible only after Load returns, so a failed load leaves its visibility
@@ -79,7 +79,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch2.Load(Variables.App_Path & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch2.Load(Variables.App_Path & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch2.SizeMode = PictureBoxSizeMode.Zoom
         picAch2.Visible = True
         Me.con.Close()
@@ -106,7 +106,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch3.Load(Variables.App_Path & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch3.Load(Variables.App_Path & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch3.SizeMode = PictureBoxSizeMode.Zoom
         picAch3.Visible = True
         Me.con.Close()
@@ -133,7 +133,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch4.Load(Variables.App_Path & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch4.Load(Variables.App_Path & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch4.SizeMode = PictureBoxSizeMode.Zoom
         picAch4.Visible = True
         Me.con.Close()
@@ -160,7 +160,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch5.Load(Variables.App_Path & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch5.Load(Variables.App_Path & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch5.SizeMode = PictureBoxSizeMode.Zoom
         picAch5.Visible = True
         Me.con.Close()
@@ -187,7 +187,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch6.Load(Variables.App_Path & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch6.Load(Variables.App_Path & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch6.SizeMode = PictureBoxSizeMode.Zoom
         picAch6.Visible = True
         Me.con.Close()
@@ -221,7 +221,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch1.Load(Variables.App_Path & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch1.Load(Variables.App_Path & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch1.SizeMode = PictureBoxSizeMode.Zoom
         picAch1.Visible = True
         Me.con.Close()
@@ -248,7 +248,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch2.Load(Variables.App_Path & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch2.Load(Variables.App_Path & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch2.SizeMode = PictureBoxSizeMode.Zoom
         picAch2.Visible = True
         Me.con.Close()
@@ -275,7 +275,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch3.Load(Variables.App_Path & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch3.Load(Variables.App_Path & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch3.SizeMode = PictureBoxSizeMode.Zoom
         picAch3.Visible = True
         Me.con.Close()
@@ -302,7 +302,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch4.Load(Variables.App_Path & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch4.Load(Variables.App_Path & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch4.SizeMode = PictureBoxSizeMode.Zoom
         picAch4.Visible = True
         Me.con.Close()
@@ -329,7 +329,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch5.Load(Variables.App_Path & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch5.Load(Variables.App_Path & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch5.SizeMode = PictureBoxSizeMode.Zoom
         picAch5.Visible = True
         Me.con.Close()
@@ -356,7 +356,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch6.Load(Variables.App_Path & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch6.Load(Variables.App_Path & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch6.SizeMode = PictureBoxSizeMode.Zoom
         picAch6.Visible = True
         Me.con.Close()
@@ -384,7 +384,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch7.Load(Variables.App_Path & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch7.Load(Variables.App_Path & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch7.SizeMode = PictureBoxSizeMode.Zoom
         picAch7.Visible = True
         Me.con.Close()

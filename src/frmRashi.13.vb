@@ -45,7 +45,7 @@ Partial Public Class frmRashi
         ' Rows(0) relies on the Clear above; without it, this would still be the first sibling's
         ' picture. Column 4 holds the file name under the pics folder. Load throws if the file is
         ' missing, and then the Visible line below is not reached.
-        picAch1.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch1.Load(App_Path() & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         ' Zoom scales the image to fit the box while keeping its aspect ratio.
         picAch1.SizeMode = PictureBoxSizeMode.Zoom
         picAch1.Visible = True
@@ -73,7 +73,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows -= 1
-        picAch2.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch2.Load(App_Path() & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch2.SizeMode = PictureBoxSizeMode.Zoom
         picAch2.Visible = True
         con.Close()
@@ -100,7 +100,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows -= 1
-        picAch3.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch3.Load(App_Path() & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch3.SizeMode = PictureBoxSizeMode.Zoom
         picAch3.Visible = True
         con.Close()
@@ -126,7 +126,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows -= 1
-        picAch4.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch4.Load(App_Path() & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch4.SizeMode = PictureBoxSizeMode.Zoom
         picAch4.Visible = True
         con.Close()
@@ -152,7 +152,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows -= 1
-        picAch5.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch5.Load(App_Path() & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch5.SizeMode = PictureBoxSizeMode.Zoom
         picAch5.Visible = True
         con.Close()
@@ -178,7 +178,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows -= 1
-        picAch6.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch6.Load(App_Path() & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch6.SizeMode = PictureBoxSizeMode.Zoom
         picAch6.Visible = True
         con.Close()
@@ -204,7 +204,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows -= 1
-        picAch7.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch7.Load(App_Path() & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch7.SizeMode = PictureBoxSizeMode.Zoom
         picAch7.Visible = True
         con.Close()
@@ -230,7 +230,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows -= 1
-        picAch8.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch8.Load(App_Path() & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch8.SizeMode = PictureBoxSizeMode.Zoom
         picAch8.Visible = True
         con.Close()

@@ -49,7 +49,7 @@ Partial Public Class frmRashi
         ' Position 4 of tblPics holds a file name relative to the pics folder under App_Path().
         ' Load reads the file immediately. If the file is missing, Load throws and the rest of the
         ' slots are skipped.
-        picAch1.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch1.Load(App_Path() & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         ' Zoom scales the image to fit the box and keeps its aspect ratio, so photos of different
         ' shapes are not stretched.
         picAch1.SizeMode = PictureBoxSizeMode.Zoom
@@ -78,7 +78,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch2.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch2.Load(App_Path() & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch2.SizeMode = PictureBoxSizeMode.Zoom
         picAch2.Visible = True
         con.Close()
@@ -103,7 +103,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch3.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch3.Load(App_Path() & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch3.SizeMode = PictureBoxSizeMode.Zoom
         picAch3.Visible = True
         con.Close()
@@ -127,7 +127,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch4.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch4.Load(App_Path() & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch4.SizeMode = PictureBoxSizeMode.Zoom
         picAch4.Visible = True
         con.Close()
@@ -151,7 +151,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch5.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch5.Load(App_Path() & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch5.SizeMode = PictureBoxSizeMode.Zoom
         picAch5.Visible = True
         con.Close()
@@ -176,7 +176,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch6.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch6.Load(App_Path() & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch6.SizeMode = PictureBoxSizeMode.Zoom
         picAch6.Visible = True
         con.Close()
@@ -201,7 +201,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch7.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch7.Load(App_Path() & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch7.SizeMode = PictureBoxSizeMode.Zoom
         picAch7.Visible = True
         con.Close()
@@ -225,7 +225,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch8.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch8.Load(App_Path() & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch8.SizeMode = PictureBoxSizeMode.Zoom
         picAch8.Visible = True
         con.Close()
@@ -249,7 +249,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch9.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch9.Load(App_Path() & "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch9.SizeMode = PictureBoxSizeMode.Zoom
         picAch9.Visible = True
         con.Close()

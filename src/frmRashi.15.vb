@@ -28,7 +28,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch1.Load((App_Path()) + "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch1.Load((App_Path()) + "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch1.SizeMode = PictureBoxSizeMode.Zoom
         picAch1.Visible = True
         con.Close()
@@ -55,7 +55,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch2.Load((App_Path()) + "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch2.Load((App_Path()) + "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch2.SizeMode = PictureBoxSizeMode.Zoom
         picAch2.Visible = True
         con.Close()
@@ -81,7 +81,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch3.Load((App_Path()) + "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch3.Load((App_Path()) + "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch3.SizeMode = PictureBoxSizeMode.Zoom
         picAch3.Visible = True
         con.Close()
@@ -108,7 +108,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch4.Load((App_Path()) + "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch4.Load((App_Path()) + "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch4.SizeMode = PictureBoxSizeMode.Zoom
         picAch4.Visible = True
         con.Close()
@@ -135,7 +135,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch5.Load((App_Path()) + "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch5.Load((App_Path()) + "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch5.SizeMode = PictureBoxSizeMode.Zoom
         picAch5.Visible = True
         con.Close()
@@ -162,7 +162,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch6.Load((App_Path()) + "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch6.Load((App_Path()) + "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch6.SizeMode = PictureBoxSizeMode.Zoom
         picAch6.Visible = True
         con.Close()
@@ -189,7 +189,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch7.Load((App_Path()) + "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch7.Load((App_Path()) + "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch7.SizeMode = PictureBoxSizeMode.Zoom
         picAch7.Visible = True
         con.Close()
@@ -216,7 +216,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch8.Load((App_Path()) + "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch8.Load((App_Path()) + "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch8.SizeMode = PictureBoxSizeMode.Zoom
         picAch8.Visible = True
         con.Close()
@@ -243,7 +243,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch9.Load((App_Path()) + "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch9.Load((App_Path()) + "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch9.SizeMode = PictureBoxSizeMode.Zoom
         picAch9.Visible = True
         con.Close()
@@ -270,7 +270,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "achPicture")
         MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch10.Load((App_Path()) + "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
+        picAch10.Load((App_Path()) + "/Pics/" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch10.SizeMode = PictureBoxSizeMode.Zoom
         picAch10.Visible = True
         con.Close()
@@ -282,7 +282,7 @@ Partial Public Class frmRashi
         Me.Cursor = Cursors.WaitCursor
         For iRows = 0 To CInt(dtgManuyList.RowCount - 1)
             If dtgManuyList.Rows(iRows).Cells(1).Value = AchManId1 Then
-                dtgManuyList.Rows(iRows).Cells(2).Selected = True
+                dtgManuyList.CurrentCell = dtgManuyList.Rows(iRows).Cells(2)
                 dtgManuyList.Select()
                 Exit For
             End If
@@ -295,7 +295,7 @@ Partial Public Class frmRashi
         Me.Cursor = Cursors.WaitCursor
         For iRows = 0 To CInt(dtgManuyList.RowCount - 1)
             If dtgManuyList.Rows(iRows).Cells(1).Value = AchManId2 Then
-                dtgManuyList.Rows(iRows).Cells(2).Selected = True
+                dtgManuyList.CurrentCell = dtgManuyList.Rows(iRows).Cells(2)
                 dtgManuyList.Select()
                 Exit For
             End If
@@ -307,7 +307,7 @@ Partial Public Class frmRashi
         Dim iRows As Integer = 0
         For iRows = 0 To CInt(dtgManuyList.RowCount - 1)
             If dtgManuyList.Rows(iRows).Cells(1).Value = AchManId3 Then
-                dtgManuyList.Rows(iRows).Cells(2).Selected = True
+                dtgManuyList.CurrentCell = dtgManuyList.Rows(iRows).Cells(2)
                 dtgManuyList.Select()
                 Exit For
             End If
@@ -318,7 +318,7 @@ Partial Public Class frmRashi
         Dim iRows As Integer = 0
         For iRows = 0 To CInt(dtgManuyList.RowCount - 1)
             If dtgManuyList.Rows(iRows).Cells(1).Value = AchManId4 Then
-                dtgManuyList.Rows(iRows).Cells(2).Selected = True
+                dtgManuyList.CurrentCell = dtgManuyList.Rows(iRows).Cells(2)
                 dtgManuyList.Select()
                 Exit For
             End If
@@ -329,7 +329,7 @@ Partial Public Class frmRashi
         Dim iRows As Integer = 0
         For iRows = 0 To CInt(dtgManuyList.RowCount - 1)
             If dtgManuyList.Rows(iRows).Cells(1).Value = AchManId5 Then
-                dtgManuyList.Rows(iRows).Cells(2).Selected = True
+                dtgManuyList.CurrentCell = dtgManuyList.Rows(iRows).Cells(2)
                 dtgManuyList.Select()
                 Exit For
             End If
@@ -340,7 +340,7 @@ Partial Public Class frmRashi
         Dim iRows As Integer = 0
         For iRows = 0 To CInt(dtgManuyList.RowCount - 1)
             If dtgManuyList.Rows(iRows).Cells(1).Value = AchManId6 Then
-                dtgManuyList.Rows(iRows).Cells(2).Selected = True
+                dtgManuyList.CurrentCell = dtgManuyList.Rows(iRows).Cells(2)
                 dtgManuyList.Select()
                 Exit For
             End If
@@ -351,7 +351,7 @@ Partial Public Class frmRashi
         Dim iRows As Integer = 0
         For iRows = 0 To CInt(dtgManuyList.RowCount - 1)
             If dtgManuyList.Rows(iRows).Cells(1).Value = AchManId7 Then
-                dtgManuyList.Rows(iRows).Cells(2).Selected = True
+                dtgManuyList.CurrentCell = dtgManuyList.Rows(iRows).Cells(2)
                 dtgManuyList.Select()
                 Exit For
             End If
@@ -362,7 +362,7 @@ Partial Public Class frmRashi
         Dim iRows As Integer = 0
         For iRows = 0 To CInt(dtgManuyList.RowCount - 1)
             If dtgManuyList.Rows(iRows).Cells(1).Value = AchManId8 Then
-                dtgManuyList.Rows(iRows).Cells(2).Selected = True
+                dtgManuyList.CurrentCell = dtgManuyList.Rows(iRows).Cells(2)
                 dtgManuyList.Select()
                 Exit For
             End If

@@ -55,7 +55,7 @@ Partial Public Class frmRashi
         Dim X As Integer = 0
         For X = 0 To dtgManuyList.RowCount - 1
             If dtgManuyList.Rows(X).Cells(1).Value = AchManId9 Then
-                dtgManuyList.Rows(X).Cells(2).Selected = True
+                dtgManuyList.CurrentCell = dtgManuyList.Rows(X).Cells(2)
                 dtgManuyList.Select()
                 Exit For
             End If
@@ -84,7 +84,7 @@ Partial Public Class frmRashi
         Dim X As Integer = 0
         For X = 0 To dtgManuyList.RowCount - 1
             If dtgManuyList.Rows(X).Cells(1).Value = AchManId10 Then
-                dtgManuyList.Rows(X).Cells(2).Selected = True
+                dtgManuyList.CurrentCell = dtgManuyList.Rows(X).Cells(2)
                 dtgManuyList.Select()
                 Exit For
             End If

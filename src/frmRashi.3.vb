@@ -138,9 +138,9 @@ Partial Public Class frmRashi
             Try
                 ' Image.FromFile keeps the file locked while the image is alive. If NoPic.jpg is
                 ' also missing, the exception leaves this method with the wait cursor still set.
-                img = Image.FromFile(App_Path() & "\Pics\" & PicName)
+                img = Image.FromFile(App_Path() & "/Pics/" & PicName)
             Catch ex As Exception
-                img = Image.FromFile(App_Path() & "\Pics\NoPic.jpg")
+                img = Image.FromFile(App_Path() & "/Pics/NoPic.jpg")
             End Try
 
             imgColumn.Image = img
@@ -156,7 +156,7 @@ Partial Public Class frmRashi
         Next
         dtgManuyList.MultiSelect = False
         ' With no rows in ManuyList, Rows(0) throws.
-        dtgManuyList.Rows(0).Cells(2).Selected = True
+        dtgManuyList.CurrentCell = dtgManuyList.Rows(0).Cells(2)
 
         dtgManuyList.Select()
         Me.Cursor = System.Windows.Forms.Cursors.Default
@@ -213,13 +213,13 @@ Partial Public Class frmRashi
             PicName = dsBD.Tables("ManuyHoledet").Rows(incDecBD).Item("PicName")
 
             Try
-                imgBD = Image.FromFile(App_Path() & "\Pics\" & PicName)
+                imgBD = Image.FromFile(App_Path() & "/Pics/" & PicName)
             Catch ex
                 ' A missing picture shows two message boxes for that row before falling back to
                 ' NoPic.jpg.
                 MsgBox(ex.Message)
                 MsgBox("לא ניתן לאתר את התמונה:" & vbNewLine & PicName, vbCritical + vbMsgBoxRight + vbMsgBoxRtlReading, "תמונה לא נמצאה")
-                imgBD = Image.FromFile(App_Path() & "\Pics\NoPic.jpg")
+                imgBD = Image.FromFile(App_Path() & "/Pics/NoPic.jpg")
             End Try
 
             imgColumn.Image = imgBD
@@ -339,7 +339,7 @@ Partial Public Class frmRashi
             MaxRows = ds.Tables("FatherPicture").Rows.Count - 1
             ' Item(4) of tblPics is the file name under pics. A parent with no Main picture row
             ' makes Rows(0) throw, and the caller catches it.
-            picFather.Load(App_Path() & "\pics\" & ds.Tables("FatherPicture").Rows(0).Item(4))
+            picFather.Load(App_Path() & "/Pics/" & ds.Tables("FatherPicture").Rows(0).Item(4))
             picFather.SizeMode = PictureBoxSizeMode.Zoom
             picFather.Visible = True
             con.Close()
@@ -385,7 +385,7 @@ Partial Public Class frmRashi
             da = New OleDbDataAdapter(sql, con)
             da.Fill(ds, "MotherPicture")
             MaxRows = ds.Tables("MotherPicture").Rows.Count - 1
-            picMother.Load(App_Path() & "\pics\" & ds.Tables("MotherPicture").Rows(0).Item(4))
+            picMother.Load(App_Path() & "/Pics/" & ds.Tables("MotherPicture").Rows(0).Item(4))
             picMother.SizeMode = PictureBoxSizeMode.Zoom
             picMother.Visible = True
             con.Close()
@@ -421,7 +421,7 @@ Partial Public Class frmRashi
         picMain.Height = 106
         picMain.Width = 106
 
-        picMain.Load(App_Path() & "\pics\" & dsPic.Tables("MainPic").Rows(0).Item(4))
+        picMain.Load(App_Path() & "/Pics/" & dsPic.Tables("MainPic").Rows(0).Item(4))
         picMain.SizeMode = PictureBoxSizeMode.Zoom
 
     End Sub
@@ -429,70 +429,70 @@ Partial Public Class frmRashi
         pic1.Height = 50
         pic1.Width = 50
 
-        pic1.Load(App_Path() & "\pics\" & dsPic.Tables("MainPic").Rows(1).Item(4))
+        pic1.Load(App_Path() & "/Pics/" & dsPic.Tables("MainPic").Rows(1).Item(4))
         pic1.SizeMode = PictureBoxSizeMode.Zoom
     End Sub
     Private Sub HatzegPic2()
         pic2.Height = 50
         pic2.Width = 50
 
-        pic2.Load(App_Path() & "\pics\" & dsPic.Tables("MainPic").Rows(2).Item(4))
+        pic2.Load(App_Path() & "/Pics/" & dsPic.Tables("MainPic").Rows(2).Item(4))
         pic2.SizeMode = PictureBoxSizeMode.Zoom
     End Sub
     Private Sub HatzegPic3()
         pic3.Height = 50
         pic3.Width = 50
 
-        pic3.Load(App_Path() & "\pics\" & dsPic.Tables("MainPic").Rows(3).Item(4))
+        pic3.Load(App_Path() & "/Pics/" & dsPic.Tables("MainPic").Rows(3).Item(4))
         pic3.SizeMode = PictureBoxSizeMode.Zoom
     End Sub
     Private Sub HatzegPic4()
         pic4.Height = 50
         pic4.Width = 50
 
-        pic4.Load(App_Path() & "\pics\" & dsPic.Tables("MainPic").Rows(4).Item(4))
+        pic4.Load(App_Path() & "/Pics/" & dsPic.Tables("MainPic").Rows(4).Item(4))
         pic4.SizeMode = PictureBoxSizeMode.Zoom
     End Sub
     Private Sub HatzegPic5()
         pic5.Height = 50
         pic5.Width = 50
 
-        pic5.Load(App_Path() & "\pics\" & dsPic.Tables("MainPic").Rows(5).Item(4))
+        pic5.Load(App_Path() & "/Pics/" & dsPic.Tables("MainPic").Rows(5).Item(4))
         pic5.SizeMode = PictureBoxSizeMode.Zoom
     End Sub
     Private Sub HatzegPic6()
         pic6.Height = 50
         pic6.Width = 50
 
-        pic6.Load(App_Path() & "\pics\" & dsPic.Tables("MainPic").Rows(6).Item(4))
+        pic6.Load(App_Path() & "/Pics/" & dsPic.Tables("MainPic").Rows(6).Item(4))
         pic6.SizeMode = PictureBoxSizeMode.Zoom
     End Sub
     Private Sub HatzegPic7()
         pic7.Height = 50
         pic7.Width = 50
 
-        pic7.Load(App_Path() & "\pics\" & dsPic.Tables("MainPic").Rows(7).Item(4))
+        pic7.Load(App_Path() & "/Pics/" & dsPic.Tables("MainPic").Rows(7).Item(4))
         pic7.SizeMode = PictureBoxSizeMode.Zoom
     End Sub
     Private Sub HatzegPic8()
         pic8.Height = 50
         pic8.Width = 50
 
-        pic8.Load(App_Path() & "\pics\" & dsPic.Tables("MainPic").Rows(8).Item(4))
+        pic8.Load(App_Path() & "/Pics/" & dsPic.Tables("MainPic").Rows(8).Item(4))
         pic8.SizeMode = PictureBoxSizeMode.Zoom
     End Sub
     Private Sub HatzegPic9()
         pic9.Height = 50
         pic9.Width = 50
 
-        pic9.Load(App_Path() & "\pics\" & dsPic.Tables("MainPic").Rows(9).Item(4))
+        pic9.Load(App_Path() & "/Pics/" & dsPic.Tables("MainPic").Rows(9).Item(4))
         pic9.SizeMode = PictureBoxSizeMode.Zoom
     End Sub
     Private Sub HatzegPic10()
         pic10.Height = 50
         pic10.Width = 50
 
-        pic10.Load(App_Path() & "\pics\" & dsPic.Tables("MainPic").Rows(10).Item(4))
+        pic10.Load(App_Path() & "/Pics/" & dsPic.Tables("MainPic").Rows(10).Item(4))
         pic10.SizeMode = PictureBoxSizeMode.Zoom
 
 

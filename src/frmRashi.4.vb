@@ -182,9 +182,9 @@ Partial Public Class frmRashi
         LoadHoledet()
         con.Close()
 
-        dtgManuyList.Rows(ManuyRow).Cells(2).Selected = True
+        dtgManuyList.CurrentCell = dtgManuyList.Rows(ManuyRow).Cells(2)
         dtgManuyList.Select()
-        dtgManuyList.Rows(ManuyRow).Cells(3).Selected = True
+        dtgManuyList.CurrentCell = dtgManuyList.Rows(ManuyRow).Cells(3)
         dtgManuyList.Select()
 
         Me.Cursor = Cursors.Default
@@ -386,7 +386,7 @@ Partial Public Class frmRashi
             ' Column 1 of the grid holds each person's ManId. The first matching row is selected;
             ' if no row matches, the selection is left unchanged.
             If dtgManuyList.Rows(GroupRowIndex).Cells(1).Value = FatherManId Then
-                dtgManuyList.Rows(GroupRowIndex).Cells(2).Selected = True
+                dtgManuyList.CurrentCell = dtgManuyList.Rows(GroupRowIndex).Cells(2)
                 dtgManuyList.Select()
                 Exit Sub
             End If
@@ -409,7 +409,7 @@ Partial Public Class frmRashi
         For GroupRowIndex = 0 To MaxGroupRow
             ' Same search as picFather_Click, but for the mother's ManId.
             If dtgManuyList.Rows(GroupRowIndex).Cells(1).Value = MotherManId Then
-                dtgManuyList.Rows(GroupRowIndex).Cells(2).Selected = True
+                dtgManuyList.CurrentCell = dtgManuyList.Rows(GroupRowIndex).Cells(2)
                 dtgManuyList.Select()
                 Exit Sub
             End If
@@ -500,7 +500,7 @@ Partial Public Class frmRashi
 
             ' The partner needs a 'Main' row in tblPics. Its column 4 file name is looked for in
             ' the pics folder under the program path.
-            picZug.Load(App_Path() & "\pics\" & ds.Tables("zugPicture").Rows(0).Item(4))
+            picZug.Load(App_Path() & "/Pics/" & ds.Tables("zugPicture").Rows(0).Item(4))
             picZug.SizeMode = PictureBoxSizeMode.Zoom
             picZug.Visible = True
             con.Close()
@@ -521,7 +521,7 @@ Partial Public Class frmRashi
         For GroupRowIndex = 0 To MaxGroupRow
             ' Same search as picFather_Click, using the ManId that ZugCheck stored.
             If dtgManuyList.Rows(GroupRowIndex).Cells(1).Value = ZugManId Then
-                dtgManuyList.Rows(GroupRowIndex).Cells(2).Selected = True
+                dtgManuyList.CurrentCell = dtgManuyList.Rows(GroupRowIndex).Cells(2)
                 dtgManuyList.Select()
                 Exit Sub
             End If

@@ -311,7 +311,7 @@ Partial Public Class frmRashi
         MaxRows = MaxRows - 1
         ' Rows(0) takes the first Main picture when several exist, and the read throws when there
         ' are none. Item(4) is joined to the pics folder under App_Path as a file name.
-        picYeled1.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled1.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         ' Zoom scales the photo to fit the box and keeps its aspect ratio.
         picYeled1.SizeMode = PictureBoxSizeMode.Zoom
         picYeled1.Visible = True
@@ -343,7 +343,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picYeled2.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled2.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled2.SizeMode = PictureBoxSizeMode.Zoom
         picYeled2.Visible = True
         con.Close()
@@ -371,7 +371,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picYeled3.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled3.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled3.SizeMode = PictureBoxSizeMode.Zoom
         picYeled3.Visible = True
         con.Close()

@@ -43,10 +43,10 @@ Partial Public Class frmRashi
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows -= 1
         ' Takes the first Main row, not the last, when a child has several. Column 4 of tblPics is
-        ' appended after "\pics\" under the application folder, so it must be a name relative to
+        ' appended after "/Pics/" under the application folder, so it must be a name relative to
         ' that folder. Load reads the file synchronously and throws if it is missing or is not an
         ' image.
-        picYeled1.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled1.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         ' Zoom scales the image to fit the box while keeping its aspect ratio.
         picYeled1.SizeMode = PictureBoxSizeMode.Zoom
         ' The picture box is made visible only after Load returns. An exception in Load leaves
@@ -75,7 +75,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows -= 1
-        picYeled2.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled2.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled2.SizeMode = PictureBoxSizeMode.Zoom
         picYeled2.Visible = True
         con.Close()
@@ -99,7 +99,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows -= 1
-        picYeled3.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled3.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled3.SizeMode = PictureBoxSizeMode.Zoom
         picYeled3.Visible = True
         con.Close()
@@ -123,7 +123,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows -= 1
-        picYeled4.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled4.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled4.SizeMode = PictureBoxSizeMode.Zoom
         picYeled4.Visible = True
         con.Close()
@@ -153,7 +153,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows -= 1
-        picYeled1.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled1.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled1.SizeMode = PictureBoxSizeMode.Zoom
         picYeled1.Visible = True
         con.Close()
@@ -177,7 +177,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows -= 1
-        picYeled2.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled2.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled2.SizeMode = PictureBoxSizeMode.Zoom
         picYeled2.Visible = True
         con.Close()
@@ -201,7 +201,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows -= 1
-        picYeled3.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled3.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled3.SizeMode = PictureBoxSizeMode.Zoom
         picYeled3.Visible = True
         con.Close()
@@ -225,7 +225,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows -= 1
-        picYeled4.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled4.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled4.SizeMode = PictureBoxSizeMode.Zoom
         picYeled4.Visible = True
         con.Close()
@@ -249,7 +249,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows -= 1
-        picYeled5.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled5.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled5.SizeMode = PictureBoxSizeMode.Zoom
         picYeled5.Visible = True
         con.Close()
@@ -279,7 +279,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows -= 1
-        picYeled1.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled1.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled1.SizeMode = PictureBoxSizeMode.Zoom
         picYeled1.Visible = True
         con.Close()
@@ -303,7 +303,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows -= 1
-        picYeled2.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled2.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled2.SizeMode = PictureBoxSizeMode.Zoom
         picYeled2.Visible = True
         con.Close()
@@ -327,7 +327,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows -= 1
-        picYeled3.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled3.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled3.SizeMode = PictureBoxSizeMode.Zoom
         picYeled3.Visible = True
         con.Close()
@@ -351,7 +351,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows -= 1
-        picYeled4.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled4.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled4.SizeMode = PictureBoxSizeMode.Zoom
         picYeled4.Visible = True
         con.Close()
@@ -376,7 +376,7 @@ Partial Public Class frmRashi
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows -= 1
         ' Slot 5 is filled only by the five- and six-child loaders.
-        picYeled5.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled5.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled5.SizeMode = PictureBoxSizeMode.Zoom
         picYeled5.Visible = True
         con.Close()
@@ -401,7 +401,7 @@ Partial Public Class frmRashi
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows -= 1
         ' Slot 6 is filled only here.
-        picYeled6.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled6.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled6.SizeMode = PictureBoxSizeMode.Zoom
         picYeled6.Visible = True
         con.Close()

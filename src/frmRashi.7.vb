@@ -41,9 +41,9 @@ Partial Public Class frmRashi
         MaxRows = MaxRows - 1
         ' Takes the first Main row for this id. With no such row Rows(0) throws, the later slots
         ' stay unfilled and con stays open. Column 4 is a file name under the pics folder: a value
-        ' "a.jpg" loads App_Path() & "\pics\a.jpg". Load reads the file before returning and
+        ' "a.jpg" loads App_Path() & "/Pics/a.jpg". Load reads the file before returning and
         ' throws if it cannot be opened.
-        picYeled1.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled1.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         ' Zoom fits the whole image inside the box and keeps its aspect ratio.
         picYeled1.SizeMode = PictureBoxSizeMode.Zoom
         ' This is reached only after Load has returned, so a slot is never made visible with a
@@ -70,7 +70,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picYeled2.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled2.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled2.SizeMode = PictureBoxSizeMode.Zoom
         picYeled2.Visible = True
         con.Close()
@@ -93,7 +93,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picYeled3.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled3.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled3.SizeMode = PictureBoxSizeMode.Zoom
         picYeled3.Visible = True
         con.Close()
@@ -116,7 +116,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picYeled4.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled4.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled4.SizeMode = PictureBoxSizeMode.Zoom
         picYeled4.Visible = True
         con.Close()
@@ -139,7 +139,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picYeled5.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled5.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled5.SizeMode = PictureBoxSizeMode.Zoom
         picYeled5.Visible = True
         con.Close()
@@ -162,7 +162,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picYeled6.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled6.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled6.SizeMode = PictureBoxSizeMode.Zoom
         picYeled6.Visible = True
         con.Close()
@@ -185,7 +185,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picYeled7.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled7.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled7.SizeMode = PictureBoxSizeMode.Zoom
         picYeled7.Visible = True
         ' con ends closed, so this method or YeledPratimTmunot8 can be called again.
@@ -217,7 +217,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picYeled1.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled1.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled1.SizeMode = PictureBoxSizeMode.Zoom
         picYeled1.Visible = True
         con.Close()
@@ -240,7 +240,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picYeled2.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled2.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled2.SizeMode = PictureBoxSizeMode.Zoom
         picYeled2.Visible = True
         con.Close()
@@ -263,7 +263,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picYeled3.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled3.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled3.SizeMode = PictureBoxSizeMode.Zoom
         picYeled3.Visible = True
         con.Close()
@@ -286,7 +286,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picYeled4.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled4.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled4.SizeMode = PictureBoxSizeMode.Zoom
         picYeled4.Visible = True
         con.Close()
@@ -309,7 +309,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picYeled5.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled5.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled5.SizeMode = PictureBoxSizeMode.Zoom
         picYeled5.Visible = True
         con.Close()
@@ -332,7 +332,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picYeled6.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled6.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled6.SizeMode = PictureBoxSizeMode.Zoom
         picYeled6.Visible = True
         con.Close()
@@ -355,7 +355,7 @@ Partial Public Class frmRashi
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picYeled7.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled7.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled7.SizeMode = PictureBoxSizeMode.Zoom
         picYeled7.Visible = True
         con.Close()
@@ -385,7 +385,7 @@ Partial Public Class frmRashi
         MaxRows = MaxRows - 1
         ' Slot 8's picture comes from the first Main row for YeledManId8. A missing row or file
         ' throws before picYeled8 is made visible.
-        picYeled8.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled8.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled8.SizeMode = PictureBoxSizeMode.Zoom
         picYeled8.Visible = True
         ' con ends closed, matching the state both fill methods require on entry.

@@ -46,7 +46,7 @@ Sub YeledPratimTmunot9()
         ' Column 4 holds a file name relative to the pics folder under the application path. Load
         ' reads the file synchronously and throws if the file is missing or is not an image. In
         ' that case the box stays hidden and the remaining slots are skipped.
-        picYeled1.Load(Variables.App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0)(4))
+        picYeled1.Load(Variables.App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0)(4))
         ' Zoom fits the image inside the box and keeps its aspect ratio.
         picYeled1.SizeMode = PictureBoxSizeMode.Zoom
         ' The box is shown only after Load succeeds, so a slot whose photo fails to load is never
@@ -73,7 +73,7 @@ Sub YeledPratimTmunot9()
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picYeled2.Load(Variables.App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0)(4))
+        picYeled2.Load(Variables.App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0)(4))
         picYeled2.SizeMode = PictureBoxSizeMode.Zoom
         picYeled2.Visible = True
         con.Close()
@@ -97,7 +97,7 @@ Sub YeledPratimTmunot9()
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picYeled3.Load(Variables.App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0)(4))
+        picYeled3.Load(Variables.App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0)(4))
         picYeled3.SizeMode = PictureBoxSizeMode.Zoom
         picYeled3.Visible = True
         con.Close()
@@ -121,7 +121,7 @@ Sub YeledPratimTmunot9()
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picYeled4.Load(Variables.App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0)(4))
+        picYeled4.Load(Variables.App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0)(4))
         picYeled4.SizeMode = PictureBoxSizeMode.Zoom
         picYeled4.Visible = True
         con.Close()
@@ -145,7 +145,7 @@ Sub YeledPratimTmunot9()
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picYeled5.Load(Variables.App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0)(4))
+        picYeled5.Load(Variables.App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0)(4))
         picYeled5.SizeMode = PictureBoxSizeMode.Zoom
         picYeled5.Visible = True
         con.Close()
@@ -169,7 +169,7 @@ Sub YeledPratimTmunot9()
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picYeled6.Load(Variables.App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0)(4))
+        picYeled6.Load(Variables.App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0)(4))
         picYeled6.SizeMode = PictureBoxSizeMode.Zoom
         picYeled6.Visible = True
         con.Close()
@@ -193,7 +193,7 @@ Sub YeledPratimTmunot9()
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picYeled7.Load(Variables.App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0)(4))
+        picYeled7.Load(Variables.App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0)(4))
         picYeled7.SizeMode = PictureBoxSizeMode.Zoom
         picYeled7.Visible = True
         con.Close()
@@ -217,7 +217,7 @@ Sub YeledPratimTmunot9()
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picYeled8.Load(Variables.App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0)(4))
+        picYeled8.Load(Variables.App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0)(4))
         picYeled8.SizeMode = PictureBoxSizeMode.Zoom
         picYeled8.Visible = True
         con.Close()
@@ -241,7 +241,7 @@ Sub YeledPratimTmunot9()
         da.Fill(ds, "YeledPicture")
         MaxRows = ds.Tables("YeledPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picYeled9.Load(Variables.App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0)(4))
+        picYeled9.Load(Variables.App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0)(4))
         picYeled9.SizeMode = PictureBoxSizeMode.Zoom
         picYeled9.Visible = True
         con.Close()

@@ -64,9 +64,9 @@ Partial Public Class frmRashi
         ' Only the first row returned is shown when a child has more than one Main picture. With
         ' no ORDER BY, the database decides which row comes first. With no Main picture at all,
         ' Rows(0) throws. Column 4 holds a file name relative to the pics folder. For example,
-        ' with App_Path() giving C:\Tree and a stored name a.jpg, this loads C:\Tree\pics\a.jpg. A
+        ' with App_Path() giving C:\Tree and a stored name a.jpg, this loads a.jpg in C:\Tree\Pics. A
         ' stored name starting with a backslash would double it.
-        picYeled1.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled1.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled1.SizeMode = PictureBoxSizeMode.Zoom
         picYeled1.Visible = True
 
@@ -102,7 +102,7 @@ Partial Public Class frmRashi
         MaxRows = ds.Tables("YeledPicture").Rows.Count ' Read mumber of pictures in tblPic
         MaxRows = MaxRows - 1  ' Rows number -1
 
-        picYeled2.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled2.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled2.SizeMode = PictureBoxSizeMode.Zoom
         picYeled2.Visible = True
 
@@ -136,7 +136,7 @@ Partial Public Class frmRashi
         MaxRows = ds.Tables("YeledPicture").Rows.Count ' Read mumber of pictures in tblPic
         MaxRows = MaxRows - 1  ' Rows number -1
 
-        picYeled3.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled3.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled3.SizeMode = PictureBoxSizeMode.Zoom
         picYeled3.Visible = True
 
@@ -170,7 +170,7 @@ Partial Public Class frmRashi
         MaxRows = ds.Tables("YeledPicture").Rows.Count ' Read mumber of pictures in tblPic
         MaxRows = MaxRows - 1  ' Rows number -1
 
-        picYeled4.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled4.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled4.SizeMode = PictureBoxSizeMode.Zoom
         picYeled4.Visible = True
 
@@ -204,7 +204,7 @@ Partial Public Class frmRashi
         MaxRows = ds.Tables("YeledPicture").Rows.Count ' Read mumber of pictures in tblPic
         MaxRows = MaxRows - 1  ' Rows number -1
 
-        picYeled5.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled5.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled5.SizeMode = PictureBoxSizeMode.Zoom
         picYeled5.Visible = True
 
@@ -238,7 +238,7 @@ Partial Public Class frmRashi
         MaxRows = ds.Tables("YeledPicture").Rows.Count ' Read mumber of pictures in tblPic
         MaxRows = MaxRows - 1  ' Rows number -1
 
-        picYeled6.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled6.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled6.SizeMode = PictureBoxSizeMode.Zoom
         picYeled6.Visible = True
 
@@ -272,7 +272,7 @@ Partial Public Class frmRashi
         MaxRows = ds.Tables("YeledPicture").Rows.Count ' Read mumber of pictures in tblPic
         MaxRows = MaxRows - 1  ' Rows number -1
 
-        picYeled7.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled7.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled7.SizeMode = PictureBoxSizeMode.Zoom
         picYeled7.Visible = True
 
@@ -306,7 +306,7 @@ Partial Public Class frmRashi
         MaxRows = ds.Tables("YeledPicture").Rows.Count ' Read mumber of pictures in tblPic
         MaxRows = MaxRows - 1  ' Rows number -1
 
-        picYeled8.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled8.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled8.SizeMode = PictureBoxSizeMode.Zoom
         picYeled8.Visible = True
 
@@ -340,7 +340,7 @@ Partial Public Class frmRashi
         MaxRows = ds.Tables("YeledPicture").Rows.Count ' Read mumber of pictures in tblPic
         MaxRows = MaxRows - 1  ' Rows number -1
 
-        picYeled9.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled9.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled9.SizeMode = PictureBoxSizeMode.Zoom
         picYeled9.Visible = True
 
@@ -374,7 +374,7 @@ Partial Public Class frmRashi
         MaxRows = ds.Tables("YeledPicture").Rows.Count ' Read mumber of pictures in tblPic
         MaxRows = MaxRows - 1  ' Rows number -1
 
-        picYeled10.Load(App_Path() & "\pics\" & ds.Tables("YeledPicture").Rows(0).Item(4))
+        picYeled10.Load(App_Path() & "/Pics/" & ds.Tables("YeledPicture").Rows(0).Item(4))
         picYeled10.SizeMode = PictureBoxSizeMode.Zoom
         picYeled10.Visible = True
 
@@ -462,9 +462,9 @@ Partial Public Class frmRashi
             ' Column 1 of dtgManuyList must hold the ManId. Only the first matching row is
             ' selected.
             If dtgManuyList.Rows(grdRowCounter).Cells(1).Value = YeledManId1 Then
-                ' Setting Selected marks the cell but does not move CurrentCell or scroll the grid
-                ' to that row. Select() then gives the grid the focus.
-                dtgManuyList.Rows(grdRowCounter).Cells(2).Selected = True
+                ' Making the cell current selects it, scrolls the grid to that row and shows that
+                ' person through CellEnter. Select() then gives the grid the focus.
+                dtgManuyList.CurrentCell = dtgManuyList.Rows(grdRowCounter).Cells(2)
                 dtgManuyList.Select()
                 ' Exit Sub returns before the reset to Default below, so after a match the cursor
                 ' stays WaitCursor until the next MouseMove over the picture sets Hand, or
@@ -493,7 +493,7 @@ Partial Public Class frmRashi
         Cursor = Cursors.WaitCursor
         For grdRowCounter = 0 To (dtgManuyList.RowCount - 1)
             If dtgManuyList.Rows(grdRowCounter).Cells(1).Value = YeledManId2 Then
-                dtgManuyList.Rows(grdRowCounter).Cells(2).Selected = True
+                dtgManuyList.CurrentCell = dtgManuyList.Rows(grdRowCounter).Cells(2)
                 dtgManuyList.Select()
                 Exit Sub
             End If
@@ -510,7 +510,7 @@ Partial Public Class frmRashi
 
         For grdRowCounter = 0 To (dtgManuyList.RowCount - 1)
             If dtgManuyList.Rows(grdRowCounter).Cells(1).Value = YeledManId3 Then
-                dtgManuyList.Rows(grdRowCounter).Cells(2).Selected = True
+                dtgManuyList.CurrentCell = dtgManuyList.Rows(grdRowCounter).Cells(2)
                 dtgManuyList.Select()
                 Exit For
             End If
@@ -522,7 +522,7 @@ Partial Public Class frmRashi
 
         For grdRowCounter = 0 To (dtgManuyList.RowCount - 1)
             If dtgManuyList.Rows(grdRowCounter).Cells(1).Value = YeledManId4 Then
-                dtgManuyList.Rows(grdRowCounter).Cells(2).Selected = True
+                dtgManuyList.CurrentCell = dtgManuyList.Rows(grdRowCounter).Cells(2)
                 dtgManuyList.Select()
                 Exit For
             End If
@@ -534,7 +534,7 @@ Partial Public Class frmRashi
 
         For grdRowCounter = 0 To (dtgManuyList.RowCount - 1)
             If dtgManuyList.Rows(grdRowCounter).Cells(1).Value = YeledManId5 Then
-                dtgManuyList.Rows(grdRowCounter).Cells(2).Selected = True
+                dtgManuyList.CurrentCell = dtgManuyList.Rows(grdRowCounter).Cells(2)
                 dtgManuyList.Select()
                 Exit For
             End If
@@ -546,7 +546,7 @@ Partial Public Class frmRashi
 
         For grdRowCounter = 0 To (dtgManuyList.RowCount - 1)
             If dtgManuyList.Rows(grdRowCounter).Cells(1).Value = YeledManId6 Then
-                dtgManuyList.Rows(grdRowCounter).Cells(2).Selected = True
+                dtgManuyList.CurrentCell = dtgManuyList.Rows(grdRowCounter).Cells(2)
                 dtgManuyList.Select()
                 Exit For
             End If
@@ -558,7 +558,7 @@ Partial Public Class frmRashi
 
         For grdRowCounter = 0 To (dtgManuyList.RowCount - 1)
             If dtgManuyList.Rows(grdRowCounter).Cells(1).Value = YeledManId7 Then
-                dtgManuyList.Rows(grdRowCounter).Cells(2).Selected = True
+                dtgManuyList.CurrentCell = dtgManuyList.Rows(grdRowCounter).Cells(2)
                 dtgManuyList.Select()
                 Exit For
             End If
@@ -570,7 +570,7 @@ Partial Public Class frmRashi
 
         For grdRowCounter = 0 To (dtgManuyList.RowCount - 1)
             If dtgManuyList.Rows(grdRowCounter).Cells(1).Value = YeledManId8 Then
-                dtgManuyList.Rows(grdRowCounter).Cells(2).Selected = True
+                dtgManuyList.CurrentCell = dtgManuyList.Rows(grdRowCounter).Cells(2)
                 dtgManuyList.Select()
                 Exit For
             End If
@@ -582,7 +582,7 @@ Partial Public Class frmRashi
 
         For grdRowCounter = 0 To (dtgManuyList.RowCount - 1)
             If dtgManuyList.Rows(grdRowCounter).Cells(1).Value = YeledManId9 Then
-                dtgManuyList.Rows(grdRowCounter).Cells(2).Selected = True
+                dtgManuyList.CurrentCell = dtgManuyList.Rows(grdRowCounter).Cells(2)
                 dtgManuyList.Select()
                 Exit For
             End If
@@ -594,7 +594,7 @@ Partial Public Class frmRashi
 
         For grdRowCounter = 0 To (dtgManuyList.RowCount - 1)
             If dtgManuyList.Rows(grdRowCounter).Cells(1).Value = YeledManId10 Then
-                dtgManuyList.Rows(grdRowCounter).Cells(2).Selected = True
+                dtgManuyList.CurrentCell = dtgManuyList.Rows(grdRowCounter).Cells(2)
                 dtgManuyList.Select()
                 Exit For
             End If
