@@ -170,8 +170,8 @@ Partial Public Class frmRashi
     Private Sub AdkenList()
         Dim ManuyRow As Integer
 
-        ' The row index is read before the reload, so the grid needs a current row here. After the
-        ' reload it must still have at least that many rows for the reselect below to work.
+        ' The row index is read before the reload, so the grid needs a current row here. When the
+        ' reload has fewer rows (the last row's person was deleted), the new last row is reselected.
         ManuyRow = dtgManuyList.CurrentRow.Index
         ' The connection is opened only if it is closed. LoadManuy and LoadHoledet both run on it,
         ' and it is closed after both.
@@ -181,6 +181,7 @@ Partial Public Class frmRashi
         LoadManuy()
         LoadHoledet()
         con.Close()
+        If ManuyRow >= dtgManuyList.RowCount Then ManuyRow = dtgManuyList.RowCount - 1
 
         dtgManuyList.CurrentCell = dtgManuyList.Rows(ManuyRow).Cells(2)
         dtgManuyList.Select()

@@ -46,7 +46,7 @@ End Module
 ''' <summary>
 ''' Acts as the user on the windows that open while the program waits in ShowDialog or MsgBox:
 ''' each step acts on the next modal window that opens. A step is the text of the button to press
-''' on a message box, or an action on a dialog.
+''' on a message box, or an action on a dialog (User.Dialog).
 ''' </summary>
 Class User
     Implements IDisposable
@@ -62,20 +62,10 @@ Class User
         Next
     End Sub
 
-    Private Sub clock_Tick(sender As Object, e As EventArgs) Handles clock.Tick
-        For Each window In Application.OpenForms.Cast(Of Form).ToArray()
-            If steps.Count = 0 Then Return
-            If Not window.Modal OrElse Not window.Visible OrElse seen.Contains(window) Then Continue For
-            seen.Add(window)
-            Dim stepNow = steps.Dequeue()
-            If TypeOf stepNow Is String Then
-                Messages.Add(CStr(window.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(window)))
-                window.Controls.OfType(Of Button).First(Function(b) b.Text = CStr(stepNow)).PerformClick()
-            Else
-                CType(stepNow, Action(Of Form))(window)
-            End If
-        Next
-    End Sub
+    ''' <summary>A step that acts on a dialog of type T.</summary>
+    Shared Function Dialog(Of T As Form)(act As Action(Of T)) As Object
+        Return New Action(Of Form)(Sub(window) act(CType(window, T)))
+    End Function
 
     ''' <summary>The steps that no window came for.</summary>
     ReadOnly Property Left As Integer
@@ -83,6 +73,26 @@ Class User
             Return steps.Count
         End Get
     End Property
+
+    Private Sub clock_Tick(sender As Object, e As EventArgs) Handles clock.Tick
+        For Each window In Application.OpenForms.Cast(Of Form).ToArray()
+            If steps.Count = 0 Then Return
+            If Not window.Modal OrElse Not window.Visible OrElse seen.Contains(window) Then Continue For
+            seen.Add(window)
+            Dim stepNow = steps.Dequeue()
+            ' The step runs after this tick returns: the timer does not tick while a tick runs,
+            ' and the step may open the next window.
+            window.BeginInvoke(New Action(
+                Sub()
+                    If TypeOf stepNow Is String Then
+                        Messages.Add(CStr(window.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(window)))
+                        window.Controls.OfType(Of Button).First(Function(b) b.Text = CStr(stepNow)).PerformClick()
+                    Else
+                        CType(stepNow, Action(Of Form))(window)
+                    End If
+                End Sub))
+        Next
+    End Sub
 
     Sub Dispose() Implements IDisposable.Dispose
         clock.Dispose()
