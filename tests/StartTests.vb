@@ -1,12 +1,17 @@
 Public Class StartTests
-    ''' <summary>Job 1 and 2: on a fresh database the first person is listed, selected and shown.</summary>
+    ''' <summary>Job 1 and 2: the list, this month's birthdays, the version, and the first person shown.</summary>
     <Fact>
     Sub Start_lists_selects_and_shows_the_first_person()
         Fresh()
+        AddPerson("כהן", "דוד", "זכר", "1980-" & Today.ToString("MM") & "-05")
         Dim main = Start()
 
-        Assert.Equal(1, main.dtgManuyList.RowCount)
+        Assert.Equal(2, main.dtgManuyList.RowCount)
         Assert.Equal("ישראלי", main.dtgManuyList.CurrentRow.Cells("Lname").Value)
+        Assert.NotNull(main.dtgManuyList.Rows(1).Cells("PicName").Value)
+        Assert.Equal("דוד", main.dtgHoledet.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("Bdate").Value.Month = Today.Month).Cells("Fname").Value)
+        Assert.Equal(GetType(Shorashim.frmRashi).Assembly.GetCustomAttributes(GetType(Reflection.AssemblyInformationalVersionAttribute), False).Cast(Of Reflection.AssemblyInformationalVersionAttribute).Single().InformationalVersion, main.lblCurrentVersion.Text)
+
         Assert.Equal("ישראל ישראלי", main.lblShemChoose.Text)
         Assert.Equal("זכר", main.lblMin.Text)
         Assert.Equal("01/01/2000", main.lblBdate.Text)
@@ -15,8 +20,5 @@ Public Class StartTests
         Assert.Equal("לא הוגדר אב", main.lblFatherName.Text)
         Assert.NotNull(main.picMain.Image)
         Assert.NotNull(main.pic10.Image)
-        Assert.NotNull(main.dtgManuyList.Rows(0).Cells("PicName").Value)
-        Assert.Equal(GetType(Shorashim.frmRashi).Assembly.GetCustomAttributes(GetType(Reflection.AssemblyInformationalVersionAttribute), False).Cast(Of Reflection.AssemblyInformationalVersionAttribute).Single().InformationalVersion, main.lblCurrentVersion.Text)
-        Assert.Equal(0, main.dtgHoledet.RowCount)
     End Sub
 End Class
