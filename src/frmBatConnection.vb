@@ -177,9 +177,10 @@ endproc:
                 newrow3 = ds.Tables("SaveBrother").NewRow()
                 newrow3("ManId") = ManIdBen
                 ' Sons become Ach and daughters become Achot for the new daughter, and each pair
-                ' is saved in both directions.
+                ' is saved in both directions; other links (a parent, a sibling) are skipped.
                 If ds.Tables("SaveBrother").Rows(i)("ConType") = "Ben" Then newrow3("ConType") = "Ach"
                 If ds.Tables("SaveBrother").Rows(i)("ConType") = "Bat" Then newrow3("ConType") = "Achot"
+                If IsDBNull(newrow3("ConType")) Then Continue For
                 lasKval = newrow3("ConType")
                 newrow3("ManId2") = ds.Tables("SaveBrother").Rows(i)("ManId2")
                 ds.Tables("SaveBrother").Rows.Add(newrow3)

@@ -24,6 +24,7 @@ Partial Public Class frmRashi
 
             Case 1
                 YeladimVeTmunotHakolFalse()
+                lblYeled5.Visible = False
 
                 picYeled1.Visible = True
                 lblYeled1.Visible = True
@@ -40,6 +41,7 @@ Partial Public Class frmRashi
 
             Case 2
                 YeladimVeTmunotHakolFalse()
+                lblYeled5.Visible = False
 
                 picYeled1.Visible = True
                 lblYeled1.Visible = True
@@ -53,6 +55,7 @@ Partial Public Class frmRashi
 
             Case 3
                 YeladimVeTmunotHakolFalse()
+                lblYeled5.Visible = False
 
                 picYeled1.Visible = True
                 lblYeled1.Visible = True
@@ -70,6 +73,7 @@ Partial Public Class frmRashi
 
             Case 4
                 YeladimVeTmunotHakolFalse()
+                lblYeled5.Visible = False
 
                 picYeled1.Visible = True
                 lblYeled1.Visible = True

@@ -1,10 +1,6 @@
 ''' <summary>Jobs 3 to 5: add, edit and delete a person from frmRashi's buttons.</summary>
 Public Class PeopleTests
 
-    Private Shared Function Row(main As Shorashim.frmRashi, fname As String) As DataGridViewRow
-        Return main.dtgManuyList.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("Fname").Value) = fname)
-    End Function
-
     <Fact>
     Sub Add_saves_the_person_with_the_Hebrew_date_and_eleven_pictures()
         Fresh()
@@ -23,7 +19,7 @@ Public Class PeopleTests
         End Using
 
         Assert.Equal(2, main.dtgManuyList.RowCount)
-        main.dtgManuyList.CurrentCell = Row(main, "שרה").Cells(2)
+        Choose(main, "שרה")
         Assert.Equal("שרה לוי", main.lblShemChoose.Text)
         Assert.Equal("נקבה", main.lblMin.Text)
         Assert.Equal("20/05/1990", main.lblBdate.Text)
@@ -85,7 +81,7 @@ Public Class PeopleTests
         Sql("INSERT INTO tblConnections (ManId, ConType, ManId2) VALUES (1, 'Ach', " & other & ")")
         Sql("INSERT INTO tblConnections (ManId, ConType, ManId2) VALUES (" & other & ", 'Ach', 1)")
         Dim main = Start()
-        main.dtgManuyList.CurrentCell = Row(main, "דוד").Cells(2)
+        Choose(main, "דוד")
         Assert.Equal(1, main.dtgManuyList.CurrentRow.Index)
 
         Using user As New User("Yes")

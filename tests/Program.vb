@@ -34,6 +34,16 @@ Module Program
         Return table
     End Function
 
+    ''' <summary>The links in tblConnections, in the order they were written: ManId ConType ManId2.</summary>
+    Function Links() As String
+        Return String.Join(", ", Sql("SELECT * FROM tblConnections ORDER BY ConId").Rows.Cast(Of DataRow).Select(Function(r) r("ManId") & " " & r("ConType") & " " & r("ManId2")))
+    End Function
+
+    ''' <summary>Clicks a person's row in the list, by first name.</summary>
+    Sub Choose(main As Shorashim.frmRashi, fname As String)
+        main.dtgManuyList.CurrentCell = main.dtgManuyList.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("Fname").Value) = fname).Cells(2)
+    End Sub
+
     ''' <summary>Opens the main window, frmRashi's default instance, as the program starts it.</summary>
     Function Start() As Shorashim.frmRashi
         Dim main = Shorashim.My.MyProject.Forms.frmRashi
@@ -45,26 +55,37 @@ End Module
 
 ''' <summary>
 ''' Acts as the user on the windows that open while the program waits in ShowDialog or MsgBox:
-''' each step acts on the next modal window that opens. A step is the text of the button to press
-''' on a message box, or an action on a dialog (User.Dialog).
+''' each step acts on the next window of its kind. A step is the text of the button to press on
+''' a message box, or an action on a dialog (User.Dialog).
 ''' </summary>
 Class User
     Implements IDisposable
-    Private ReadOnly steps As New Queue(Of Object)
+    Private Shared ReadOnly MessageBoxForm As Type = GetType(MessageBox).GetNestedType("MessageBoxForm", Reflection.BindingFlags.NonPublic)
+    Private ReadOnly steps As New Queue(Of KeyValuePair(Of Type, Action(Of Form)))
     Private ReadOnly seen As New List(Of Form)
+    Private fault As Exception
     Private WithEvents clock As New Timer With {.Interval = 50, .Enabled = True}
-    ''' <summary>The text of each message box, in the order they opened.</summary>
+    ''' <summary>The text of each message box answered, in order.</summary>
     Public ReadOnly Messages As New List(Of String)
 
     Sub New(ParamArray steps() As Object)
         For Each s In steps
-            Me.steps.Enqueue(s)
+            If TypeOf s Is String Then s = Answer(CStr(s))
+            Me.steps.Enqueue(CType(s, KeyValuePair(Of Type, Action(Of Form))))
         Next
     End Sub
 
     ''' <summary>A step that acts on a dialog of type T.</summary>
     Shared Function Dialog(Of T As Form)(act As Action(Of T)) As Object
-        Return New Action(Of Form)(Sub(window) act(CType(window, T)))
+        Return New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(window) act(CType(window, T)))
+    End Function
+
+    Private Function Answer(button As String) As KeyValuePair(Of Type, Action(Of Form))
+        Return New KeyValuePair(Of Type, Action(Of Form))(MessageBoxForm,
+            Sub(box)
+                Messages.Add(CStr(MessageBoxForm.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)))
+                box.Controls.OfType(Of Button).First(Function(b) b.Text = button).PerformClick()
+            End Sub)
     End Function
 
     ''' <summary>The steps that no window came for.</summary>
@@ -75,26 +96,27 @@ Class User
     End Property
 
     Private Sub clock_Tick(sender As Object, e As EventArgs) Handles clock.Tick
-        For Each window In Application.OpenForms.Cast(Of Form).ToArray()
-            If steps.Count = 0 Then Return
-            If Not window.Modal OrElse Not window.Visible OrElse seen.Contains(window) Then Continue For
-            seen.Add(window)
-            Dim stepNow = steps.Dequeue()
-            ' The step runs after this tick returns: the timer does not tick while a tick runs,
-            ' and the step may open the next window.
-            window.BeginInvoke(New Action(
-                Sub()
-                    If TypeOf stepNow Is String Then
-                        Messages.Add(CStr(window.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(window)))
-                        window.Controls.OfType(Of Button).First(Function(b) b.Text = CStr(stepNow)).PerformClick()
-                    Else
-                        CType(stepNow, Action(Of Form))(window)
-                    End If
-                End Sub))
-        Next
+        If steps.Count = 0 Then Return
+        Dim window = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not seen.Contains(f) AndAlso steps.Peek().Key.IsInstanceOfType(f))
+        If window Is Nothing Then Return
+        seen.Add(window)
+        Dim act = steps.Dequeue().Value
+        ' The step runs after this tick returns: the timer does not tick while a tick runs, and
+        ' the step may open the next window.
+        ' A fault closes the window and fails the test when the user is done.
+        window.BeginInvoke(New Action(
+            Sub()
+                Try
+                    act(window)
+                Catch ex As Exception
+                    fault = ex
+                    window.Close()
+                End Try
+            End Sub))
     End Sub
 
     Sub Dispose() Implements IDisposable.Dispose
         clock.Dispose()
+        If fault IsNot Nothing Then Throw New Exception("A window's step failed", fault)
     End Sub
 End Class
