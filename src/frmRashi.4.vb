@@ -220,11 +220,12 @@ Partial Public Class frmRashi
         End Select
         Ofd.Filter = "jpeg(*.jpg)|*.jpg|bmp(*.bmp)|*.bmp|gif(*.gif)|*.gif"
 
+        Ofd.FileName = ""
         Ofd.ShowDialog()
         ShemTmuna = Ofd.FileName
 
-        ' An empty file name is treated as a cancel: nothing is copied and the database is not
-        ' touched.
+        ' The name is cleared before the dialog, so an empty file name is a cancel: nothing is
+        ' copied and the database is not touched.
         If String.IsNullOrEmpty(ShemTmuna) Then
             MsgBox("לא נבחרה תמונה חדשה", MsgBoxStyle.Exclamation, "ביטול פעולה")
             Exit Sub

@@ -44,6 +44,22 @@ Module Program
         main.dtgManuyList.CurrentCell = main.dtgManuyList.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("Fname").Value) = fname).Cells(2)
     End Sub
 
+    ''' <summary>
+    ''' What the program hands to the desktop's opener while it acts: the opener is the tests'
+    ''' xdg-open, put first on the PATH, which writes down what it is asked to open.
+    ''' </summary>
+    Function Opened(act As Action) As String
+        Dim log = IO.Path.Combine(Folder, "opened.txt")
+        If Not Environment.GetEnvironmentVariable("PATH").StartsWith(Folder) Then Environment.SetEnvironmentVariable("PATH", Folder & ":" & Environment.GetEnvironmentVariable("PATH"))
+        IO.File.Delete(log)
+        act()
+        For wait = 1 To 100
+            If IO.File.Exists(log) Then Return IO.File.ReadAllText(log).Trim()
+            Threading.Thread.Sleep(50)
+        Next
+        Return ""
+    End Function
+
     ''' <summary>Opens the main window, frmRashi's default instance, as the program starts it.</summary>
     Function Start() As Shorashim.frmRashi
         Dim main = Shorashim.My.MyProject.Forms.frmRashi
@@ -86,6 +102,20 @@ Class User
                 Messages.Add(CStr(MessageBoxForm.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)))
                 box.Controls.OfType(Of Button).First(Function(b) b.Text = button).PerformClick()
             End Sub)
+    End Function
+
+    ''' <summary>A step that picks a file in an open-file dialog: its name typed, then Open.</summary>
+    Shared Function File(path As String) As Object
+        Return Dialog(Of Form)(
+            Sub(picker)
+                picker.Controls.OfType(Of ComboBox).Single(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+                picker.Controls.OfType(Of Button).Single(Function(b) b.Text = "Open").PerformClick()
+            End Sub)
+    End Function
+
+    ''' <summary>A step that presses a button of a dialog by its text.</summary>
+    Shared Function Press(button As String) As Object
+        Return Dialog(Of Form)(Sub(window) window.Controls.OfType(Of Button).Single(Function(b) b.Text = button).PerformClick())
     End Function
 
     ''' <summary>The steps that no window came for.</summary>
