@@ -180,4 +180,35 @@ Public Class RelativesTests
         click(main.picAch1)
         Assert.Equal("דוד ישראלי", main.lblShemChoose.Text)
     End Sub
+
+    ''' <summary>The names a parent dialog lists for the person, as the user sees them before cancelling.</summary>
+    Private Shared Function FathersListed(main As Shorashim.frmRashi) As String
+        Dim listed = ""
+        Using user As New User(User.Dialog(Of Shorashim.frmFatherConnection)(
+            Sub(dialog)
+                listed = String.Join(", ", dialog.lstMan.Items.Cast(Of Object))
+                dialog.btnBitul.PerformClick()
+            End Sub), "OK")
+            main.btnFather.PerformClick()
+        End Using
+        Return listed
+    End Function
+
+    <Fact>
+    Sub A_father_is_born_before_the_person_by_the_date_as_Jet_reads_it()
+        Fresh()
+        AddPerson("כהן", "אהרן", "זכר", "1985-06-01")
+        AddPerson("כהן", "משה", "זכר", "1985-12-20")
+        AddPerson("כהן", "מרים", "נקבה", "1985-12-15")
+        AddPerson("כהן", "נתן", "זכר", "1990-04-01")
+        AddPerson("לוי", "יעל", "נקבה", "1990-03-05")
+        Dim main = Start()
+
+        ' 15/12/1985 is no date month first, so Jet reads it day first.
+        Choose(main, "מרים")
+        Assert.Equal("כהן אהרן", FathersListed(main))
+        ' 05/03/1990 is read month first, as 3 May 1990.
+        Choose(main, "יעל")
+        Assert.Equal("כהן אהרן, כהן משה, כהן נתן", FathersListed(main))
+    End Sub
 End Class
