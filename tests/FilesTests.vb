@@ -1,5 +1,6 @@
 ''' <summary>Jobs 14 to 18: pictures, backup, the user's e-mail and mailing a person.</summary>
 Public Class FilesTests
+    Inherits ProgramTest
 
     ''' <summary>A red picture file, as a user's photo.</summary>
     Private Shared Function Photo() As String

@@ -1,5 +1,6 @@
 ''' <summary>Jobs 3 to 5: add, edit and delete a person from frmRashi's buttons.</summary>
 Public Class PeopleTests
+    Inherits ProgramTest
 
     <Fact>
     Sub Add_saves_the_person_with_the_Hebrew_date_and_eleven_pictures()

@@ -8,7 +8,6 @@ Module Program
 
     ''' <summary>Deletes the database, so that the Jet stand-in makes it again from its script.</summary>
     Sub Fresh()
-        Shorashim.My.MyProject.Forms.frmRashi = Nothing
         IO.File.Delete(DbFile)
     End Sub
 
@@ -70,6 +69,21 @@ Module Program
 End Module
 
 ''' <summary>
+''' A test of the program: when it ends, the program's forms of its thread are disposed, so that
+''' none is left for a finalizer, and the next test starts with new ones.
+''' </summary>
+Public MustInherit Class ProgramTest
+    Implements IDisposable
+
+    Overridable Sub Dispose() Implements IDisposable.Dispose
+        Dim forms = Shorashim.My.MyProject.Forms
+        For Each form In forms.GetType().GetProperties()
+            form.SetValue(forms, Nothing)
+        Next
+    End Sub
+End Class
+
+''' <summary>
 ''' Acts as the user on the windows that open while the program waits in ShowDialog or MsgBox:
 ''' each step acts on the next window of its kind. A step is the text of the button to press on
 ''' a message box, or an action on a dialog (User.Dialog).
@@ -108,6 +122,7 @@ Class User
     Shared Function File(path As String) As Object
         Return Dialog(Of Form)(
             Sub(picker)
+                Settle()
                 picker.Controls.OfType(Of ComboBox).Single(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
                 picker.Controls.OfType(Of Button).Single(Function(b) b.Text = "Open").PerformClick()
             End Sub)
@@ -115,8 +130,25 @@ Class User
 
     ''' <summary>A step that presses a button of a dialog by its text.</summary>
     Shared Function Press(button As String) As Object
-        Return Dialog(Of Form)(Sub(window) window.Controls.OfType(Of Button).Single(Function(b) b.Text = button).PerformClick())
+        Return Dialog(Of Form)(
+            Sub(window)
+                Settle()
+                window.Controls.OfType(Of Button).Single(Function(b) b.Text = button).PerformClick()
+            End Sub)
     End Function
+
+    ''' <summary>
+    ''' Lets a dialog finish what it does on opening, as a user's look at it does: Mono's file
+    ''' dialog draws its pictures' thumbnails from a thread, and closing it before they are drawn
+    ''' can hang it.
+    ''' </summary>
+    Private Shared Sub Settle()
+        Dim watch = Stopwatch.StartNew()
+        Do While watch.ElapsedMilliseconds < 500
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+    End Sub
 
     ''' <summary>The steps that no window came for.</summary>
     ReadOnly Property Left As Integer

@@ -1,5 +1,6 @@
 ''' <summary>Jobs 2 and 6 to 13: the link dialogs, the family shown for a person, going to a relative.</summary>
 Public Class RelativesTests
+    Inherits ProgramTest
 
     ''' <summary>Presses a link button of frmRashi, picks a name in the dialog and saves, as a user does.</summary>
     Private Shared Function Link(Of T As Form)(button As Button, name As String) As List(Of String)

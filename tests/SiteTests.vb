@@ -3,7 +3,7 @@
 ''' report. The program reaches the maker's site through its proxy, where the site's stand-in answers.
 ''' </summary>
 Public Class SiteTests
-    Implements IDisposable
+    Inherits ProgramTest
     Private Shared ReadOnly Port As Integer = FreePort()
     Private site As Net.Sockets.TcpListener
 
@@ -27,8 +27,9 @@ Public Class SiteTests
         Call New Threading.Thread(Sub() VendorSite.Site.Serve(listener, IO.Path.Combine(Folder, "site"))) With {.IsBackground = True}.Start()
     End Sub
 
-    Sub Dispose() Implements IDisposable.Dispose
+    Overrides Sub Dispose()
         If site IsNot Nothing Then site.Stop()
+        MyBase.Dispose()
     End Sub
 
     <Fact>
