@@ -57,7 +57,7 @@ Public Class FilesTests
                 shown = form.picShow.Image
                 form.Close()
             End Sub))
-            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.pic3, {EventArgs.Empty})
+            Click(main.pic3)
             Assert.Equal(0, user.Left)
         End Using
         Assert.Same(main.pic3.Image, shown)
@@ -114,8 +114,6 @@ Public Class FilesTests
         Sql("UPDATE tblMan SET SadeText1 = 'david@example.com' WHERE Fname = 'דוד'")
         Dim main = Start()
         Choose(main, "דוד")
-        Dim opened = Program.Opened(
-            Sub() GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.lblEmail, {New LinkLabelLinkClickedEventArgs(main.lblEmail.Links(0))}))
-        Assert.Equal("mailto:david@example.com", opened)
+        Assert.Equal("mailto:david@example.com", Opened(Sub() Click(main.lblEmail)))
     End Sub
 End Class

@@ -43,6 +43,15 @@ Module Program
         main.dtgManuyList.CurrentCell = main.dtgManuyList.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("Fname").Value) = fname).Cells(2)
     End Sub
 
+    ''' <summary>A click on a picture or on a link label's link, as the user's mouse gives it.</summary>
+    Sub Click(target As Control)
+        If TypeOf target Is LinkLabel Then
+            GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {New LinkLabelLinkClickedEventArgs(CType(target, LinkLabel).Links(0))})
+        Else
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
+        End If
+    End Sub
+
     ''' <summary>
     ''' What the program hands to the desktop's opener while it acts: the opener is the tests'
     ''' xdg-open, put first on the PATH, which writes down what it is asked to open.

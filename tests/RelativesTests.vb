@@ -169,16 +169,15 @@ Public Class RelativesTests
     <Fact>
     Sub Clicking_a_relative_shows_that_person()
         Dim main = Family()
-        Dim click = Sub(picture As PictureBox) GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(picture, {EventArgs.Empty})
 
-        click(main.picFather)
+        Click(main.picFather)
         Assert.Equal("אברהם ישראלי", main.lblShemChoose.Text)
         Assert.Equal("10/03/1970", main.lblBdate.Text)
         Choose(main, "ישראל")
-        click(main.picYeled2)
+        Click(main.picYeled2)
         Assert.Equal("נועה ישראלי", main.lblShemChoose.Text)
         Choose(main, "ישראל")
-        click(main.picAch1)
+        Click(main.picAch1)
         Assert.Equal("דוד ישראלי", main.lblShemChoose.Text)
     End Sub
 

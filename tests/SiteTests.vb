@@ -27,6 +27,11 @@ Public Class SiteTests
         Call New Threading.Thread(Sub() VendorSite.Site.Serve(listener, IO.Path.Combine(Folder, "site"))) With {.IsBackground = True}.Start()
     End Sub
 
+    ''' <summary>frmRashi's Mechubar: 1 while the site answered, which the web tabs wait for.</summary>
+    Private Shared Function Mechubar(main As Shorashim.frmRashi) As Integer
+        Return CInt(GetType(Shorashim.frmRashi).GetField("Mechubar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(main))
+    End Function
+
     Overrides Sub Dispose()
         If site IsNot Nothing Then site.Stop()
         MyBase.Dispose()
@@ -40,7 +45,7 @@ Public Class SiteTests
         Assert.True(main.btnShidrug.Enabled)
         Assert.Equal("שדרג תוכנה כעת", main.btnShidrug.Text)
         Assert.Contains("התוכנה עברה שדרוג נוסף", main.txtHodaot.Text)
-        Assert.Equal(1, CInt(GetType(Shorashim.frmRashi).GetField("Mechubar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(main)))
+        Assert.Equal(1, Mechubar(main))
     End Sub
 
     <Fact>
@@ -50,7 +55,7 @@ Public Class SiteTests
         Assert.False(main.btnShidrug.Enabled)
         Assert.Equal(main.lblCurrentVersion.Text, main.btnShidrug.Text)
         Assert.Equal("", main.txtHodaot.Text)
-        Assert.Equal(0, CInt(GetType(Shorashim.frmRashi).GetField("Mechubar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(main)))
+        Assert.Equal(0, Mechubar(main))
     End Sub
 
     <Fact>
@@ -83,7 +88,7 @@ Public Class SiteTests
     Sub The_site_link_goes_to_the_desktops_opener()
         Fresh()
         Dim main = Start()
-        Assert.Equal("http://familysoft.example", Opened(Sub() GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.lnkRefresh, {New LinkLabelLinkClickedEventArgs(main.lnkRefresh.Links(0))})))
+        Assert.Equal("http://familysoft.example", Opened(Sub() Click(main.lnkRefresh)))
     End Sub
 
     <Fact>
