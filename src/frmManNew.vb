@@ -381,8 +381,10 @@ Public Class frmManNew
                 Ivri = "לא"
         End Select
 
-        ' Months are numbered in HebrewCalendar order, where month 1 is Tishrei; the day letters
+        ' Months are numbered in HebrewCalendar order, where month 1 is Tishrei; in a leap year the
+        ' months after Adar I are taken one lower, so that both Adars read Adar. The day letters
         ' from above get the month name appended.
+        If New HebrewCalendar().IsLeapYear(s(0)) AndAlso s(1) > 6 Then s(1) -= 1
         Select Case s(1).ToString
             Case 1
                 Ivri = Ivri & " בתשרי"

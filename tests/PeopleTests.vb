@@ -117,6 +117,13 @@ Public Class PeopleTests
             Assert.Equal({5750, 8, 25}, form.LoaziToHeb(New Date(1990, 5, 20)))
             form.txtBdate.Value = New Date(1990, 5, 20)
             Assert.Equal("כה באייר שנת 5750", form.txtHebrewBdate.Text)
+            ' 5752 is a leap year: both Adars read Adar, and Nisan to Elul keep their own names
+            form.txtBdate.Value = New Date(1992, 3, 19)
+            Assert.Equal("יד באדר שנת 5752", form.txtHebrewBdate.Text)
+            form.txtBdate.Value = New Date(1992, 7, 20)
+            Assert.Equal("יט בתמוז שנת 5752", form.txtHebrewBdate.Text)
+            form.txtBdate.Value = New Date(1992, 9, 20)
+            Assert.Equal("כב באלול שנת 5752", form.txtHebrewBdate.Text)
         End Using
     End Sub
 End Class
