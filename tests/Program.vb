@@ -84,6 +84,23 @@ End Module
 Public MustInherit Class ProgramTest
     Implements IDisposable
 
+    ''' <summary>
+    ''' Mono 6.8 can hang the test runner as it unloads the tests' domain: the abort of the timer
+    ''' thread can land in its sort of the timers added since it last ran, the sort then fails as
+    ''' an unhandled exception, and the runner's exit waits for the unload. A timer due at once
+    ''' makes that thread sort while the domain still runs.
+    ''' </summary>
+    Shared Sub New()
+        AddHandler AppDomain.CurrentDomain.DomainUnload,
+            Sub()
+                Dim fired As New Threading.ManualResetEvent(False)
+                Dim wake As New Threading.Timer(Sub(state) fired.Set(), Nothing, 0, Threading.Timeout.Infinite)
+                fired.WaitOne(1000)
+                Threading.Thread.Sleep(100)
+                GC.KeepAlive(wake) ' not disposed: its removal would ask for another sort
+            End Sub
+    End Sub
+
     Overridable Sub Dispose() Implements IDisposable.Dispose
         Dim forms = Shorashim.My.MyProject.Forms
         For Each form In forms.GetType().GetProperties()
