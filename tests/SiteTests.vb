@@ -72,16 +72,22 @@ Public Class SiteTests
     End Sub
 
     <Fact>
-    Sub Remote_support_without_AnyDesk_downloads_it_and_reports_a_failed_download()
+    Sub Remote_support_without_AnyDesk_downloads_it_beside_the_program()
         Online()
         Fresh()
         Dim main = Start()
         main.tabMain.SelectedTab = main.TabPage3
-        Using user As New User("Yes", "OK")
-            main.btnSiyua.PerformClick()
-            Assert.StartsWith("קובץ הפעלת סיוע מרחוק", user.Messages(0))
-            Assert.Equal("החיבור לאינטרנט נכשל", user.Messages(1))
-        End Using
+        Dim anyDesk = IO.Path.Combine(Folder, "AnyDesk.exe")
+        Try
+            Using user As New User("Yes", "OK")
+                main.btnSiyua.PerformClick()
+                Assert.StartsWith("קובץ הפעלת סיוע מרחוק", user.Messages(0))
+                Assert.StartsWith("ההורדה מתבצעת כעת", user.Messages(1))
+            End Using
+            Assert.True(IO.File.Exists(anyDesk))
+        Finally
+            IO.File.Delete(anyDesk)
+        End Try
     End Sub
 
     <Fact>

@@ -1,7 +1,8 @@
 ' Stand-in for the maker's web site (vendor.example, www.vendor.example, familysoft.example and the
 ' like), which these machines cannot reach. The program reaches it as its HTTP proxy (http_proxy):
 ' a GET for any of those addresses is answered with the file held under that path in site/, and
-' anything else with 404. Start: mono VendorSite.exe [port], 8085 unless given.
+' anything else with 404. site/AnyDesk.exe is a blank placeholder for the download of AnyDesk, another
+' maker's remote-support program, which is not rebuilt. Start: mono VendorSite.exe [port], 8085 unless given.
 Public Module Site
     Sub Main(args() As String)
         Serve(New Net.Sockets.TcpListener(Net.IPAddress.Loopback, If(args.Length > 0, CInt(args(0)), 8085)), IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "site"))
