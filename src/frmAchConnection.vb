@@ -102,9 +102,9 @@ L0:
         da.Fill(ds, "BenPratim")
         lblMin.Text = ds.Tables("BenPratim").Rows(0)(3)
         lblBdate.Text = Format(ds.Tables("BenPratim").Rows(0)(4), "dd/MM/yyyy")
-        ' DateDiff "yyyy" counts year boundaries, not completed years. For example, a birth on
-        ' 31/12/2000 gives 1 on 01/01/2001.
-        lblAge.Text = Int(DateDiff("yyyy", ds.Tables("BenPratim").Rows(0)(4), Today.Date))
+        ' As yyyyMMdd numbers the dates differ by 10000 a year, so a birthday still to come this
+        ' year counts one less: born 31/12/2000, on 01/01/2001 it gives 0.
+        lblAge.Text = Int((Format(Today.Date, "yyyyMMdd") - Format(ds.Tables("BenPratim").Rows(0)(4), "yyyyMMdd")) / 10000)
         con.Close()
     End Sub
 

@@ -125,9 +125,9 @@ L0:
         lblMin.Text = Me.ds.Tables("BenPratim").Rows(0).Item(3)
 
         lblBdate.Text = Format(Me.ds.Tables("BenPratim").Rows(0).Item(4), "dd/MM/yyyy")
-        ' DateDiff with "yyyy" counts calendar-year boundaries crossed, not full years lived: born
-        ' 31/12/2000, on 01/01/2024 it shows 24.
-        lblAge.Text = Int(DateDiff("yyyy", Me.ds.Tables("BenPratim").Rows(0).Item(4), Today.Date))
+        ' As yyyyMMdd numbers the dates differ by 10000 a year, so a birthday still to come this
+        ' year counts one less: born 31/12/2000, on 01/01/2001 it gives 0.
+        lblAge.Text = Int((Format(Today.Date, "yyyyMMdd") - Format(Me.ds.Tables("BenPratim").Rows(0).Item(4), "yyyyMMdd")) / 10000)
 
         Me.con.Close()
     End Sub

@@ -120,9 +120,9 @@ endproc:
         ' Columns 3 and 4 of tblMan are read as sex and birth date.
         lblMin.Text = ds.Tables("BenPratim").Rows(0)(3)
         lblBdate.Text = Format(ds.Tables("BenPratim").Rows(0)(4), "dd/MM/yyyy")
-        ' DateDiff with "yyyy" counts year boundaries crossed, not full years, so someone born
-        ' 31/12/2000 shows 1 on 01/01/2001.
-        lblAge.Text = Int(DateDiff("yyyy", ds.Tables("BenPratim").Rows(0)(4), Today.Date))
+        ' As yyyyMMdd numbers the dates differ by 10000 a year, so a birthday still to come this
+        ' year counts one less: born 31/12/2000, on 01/01/2001 it gives 0.
+        lblAge.Text = Int((Format(Today.Date, "yyyyMMdd") - Format(ds.Tables("BenPratim").Rows(0)(4), "yyyyMMdd")) / 10000)
         con.Close()
     End Sub
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
@@ -189,7 +189,8 @@ endproc:
                 Dim newrow4 As DataRow
                 newrow4 = ds.Tables("SaveBrother").NewRow()
                 newrow4("ManId") = ds.Tables("SaveBrother").Rows(i)("ManId2")
-                newrow4("ConType") = lasKval
+                ' The new daughter is a sister to each of them.
+                newrow4("ConType") = "Achot"
                 newrow4("ManId2") = ManIdBen
                 ds.Tables("SaveBrother").Rows.Add(newrow4)
                 da.Update(ds, "SaveBrother")

@@ -133,9 +133,9 @@ Public Class frmBenConnection
         da.Fill(ds, "BenPratim")
         lblMin.Text = ds.Tables("BenPratim").Rows(0).Item(3)
         lblBdate.Text = Format(ds.Tables("BenPratim").Rows(0).Item(4), "dd/MM/yyyy")
-        ' DateDiff with "yyyy" counts year boundaries crossed, not full years: born 31/12/2000, on
-        ' 01/01/2001 it gives 1.
-        lblAge.Text = Int(DateDiff("yyyy", ds.Tables("BenPratim").Rows(0).Item(4), Today.Date))
+        ' As yyyyMMdd numbers the dates differ by 10000 a year, so a birthday still to come this
+        ' year counts one less: born 31/12/2000, on 01/01/2001 it gives 0.
+        lblAge.Text = Int((Format(Today.Date, "yyyyMMdd") - Format(ds.Tables("BenPratim").Rows(0).Item(4), "yyyyMMdd")) / 10000)
         con.Close()
     End Sub
 
@@ -220,7 +220,8 @@ Public Class frmBenConnection
                 cb = New OleDbCommandBuilder(da)
                 newRow = ds.Tables("SaveBrother").NewRow()
                 newRow.Item("ManId") = ds.Tables("SaveBrother").Rows(blabla).Item("ManId2")
-                newRow.Item("ConType") = handler
+                ' The new son is a brother to each of them.
+                newRow.Item("ConType") = "Ach"
                 newRow.Item("ManId2") = ManIdBen
                 ds.Tables("SaveBrother").Rows.Add(newRow)
                 da.Update(ds, "SaveBrother")

@@ -72,9 +72,9 @@ Public Class frmFatherConnection
         ' Item(3) and Item(4) are read by position, so this depends on the column order of tblMan.
         lblMin.Text = CType(ds.Tables("FatherPratim").Rows(0).Item(3), String)
         lblBdate.Text = Format(ds.Tables("FatherPratim").Rows(0).Item(4), "dd/MM/yyyy")
-        ' DateDiff "yyyy" counts year boundaries crossed, not birthdays passed: born 31/12/1980
-        ' shows 44 on 01/01/2024.
-        lblAge.Text = CType(Int(DateDiff("yyyy", ds.Tables("FatherPratim").Rows(0).Item(4), Today.Date, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)), String)
+        ' As yyyyMMdd numbers the dates differ by 10000 a year, so a birthday still to come this
+        ' year counts one less: born 31/12/2000, on 01/01/2001 it gives 0.
+        lblAge.Text = CType(Int((Format(Today.Date, "yyyyMMdd") - Format(ds.Tables("FatherPratim").Rows(0).Item(4), "yyyyMMdd")) / 10000), String)
         con.Close()
     End Sub
 
@@ -163,7 +163,8 @@ Public Class frmFatherConnection
                     cb = New OleDbCommandBuilder(da)
                     NewRow = ds.Tables("SaveBrother").NewRow
                     NewRow("ManId") = ds.Tables("SaveBrother").Rows(n).Item("ManId2")
-                    NewRow("ConType") = (ConType)
+                    ' The sibling's link follows this person's sex, as the Ben or Bat link above does.
+                    NewRow("ConType") = IIf(frmRashi.lblMin.Text = "זכר", "Ach", "Achot")
                     NewRow("ManId2") = ManId
 
                     ds.Tables("SaveBrother").Rows.Add(NewRow)

@@ -11,22 +11,23 @@ Partial Public Class frmMain
     Private Sub btnPic9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPic9.Click
         Ofd.Title = "Choose Image 9"
         Ofd.Filter = "jpeg(*.jpg)|*.jpg|bmp(*.bmp)|*.bmp|gif(*.gif)|*.gif"
+        Ofd.FileName = ""
         Ofd.ShowDialog()
         ShemTmuna = Ofd.FileName
-        ' An empty name means no file was chosen. In that case nothing is copied and no row is
-        ' changed.
+        ' The name is cleared before the dialog, so an empty name means no file was chosen. In that
+        ' case nothing is copied and no row is changed.
         If String.IsNullOrEmpty(ShemTmuna) Then
             MsgBox("Not selected a new image", MsgBoxStyle.Exclamation, "Cancel")
         Else
             SourceFile = ShemTmuna
             ' Dashes are used instead of colons because colons are not allowed in Windows file
             ' names.
-            ShaaNow = Format(Now, "hh-mm-ss")
+            ShaaNow = Format(Now, "HH-mm-ss")
             ' The extension is the last three characters of the path, e.g. "C:\x\dog.jpg" gives
             ' "jpg". This fits all three filter types, each of which has a three-letter extension.
             KovetzExtension = Mid(SourceFile, Len(SourceFile) - 2, 3)
-            ' The name is "pic", then the person id, year, month, day and the "hh-mm-ss" time,
-            ' then the extension. Month and day have no leading zeros, and hh is the 12-hour
+            ' The name is "pic", then the person id, year, month, day and the "HH-mm-ss" time,
+            ' then the extension. Month and day have no leading zeros, and HH is the 24-hour
             ' clock.
             ShemKovetzChadash = "pic" & Variables.ManId & DatePart("yyyy", Now) & DatePart("m", Now) & DatePart("d", Now) & ShaaNow & "." & KovetzExtension
             ' From here on ShemTmuna holds the new file name, not the chosen path. That name is
@@ -65,13 +66,14 @@ Partial Public Class frmMain
     Private Sub btnPic10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPic10.Click
         Ofd.Title = "Choose Image 10"
         Ofd.Filter = "jpeg(*.jpg)|*.jpg|bmp(*.bmp)|*.bmp|gif(*.gif)|*.gif"
+        Ofd.FileName = ""
         Ofd.ShowDialog()
         ShemTmuna = Ofd.FileName
         If String.IsNullOrEmpty(ShemTmuna) Then
             MsgBox("Not selected a new image", MsgBoxStyle.Exclamation, "Cancel")
         Else
             SourceFile = ShemTmuna
-            ShaaNow = Format(Now, "hh-mm-ss")
+            ShaaNow = Format(Now, "HH-mm-ss")
             KovetzExtension = Mid(SourceFile, Len(SourceFile) - 2, 3)
             ShemKovetzChadash = "pic" & Variables.ManId & DatePart("yyyy", Now) & DatePart("m", Now) & DatePart("d", Now) & ShaaNow & "." & KovetzExtension
             ShemTmuna = ShemKovetzChadash

@@ -493,9 +493,9 @@ Partial Public Class frmMain
 
         ' Item(4) is the birth date, shown as day/month/year whatever the machine's culture.
         lblBdate.Text = Format(ds.Tables("Pratim").Rows(0).Item(4), "dd/MM/yyyy")
-        ' DateDiff with "yyyy" counts calendar-year boundaries crossed, not whole years lived.
-        ' Example: born 20/12/2000, on 01/01/2024 this gives 24.
-        lblAge.Text = Int(DateDiff("yyyy", ds.Tables("Pratim").Rows(0).Item(4), Today.Date))
+        ' As yyyyMMdd numbers the dates differ by 10000 a year, so a birthday still to come this
+        ' year counts one less: born 31/12/2000, on 01/01/2001 it gives 0.
+        lblAge.Text = Int((Format(Today.Date, "yyyyMMdd") - Format(ds.Tables("Pratim").Rows(0).Item(4), "yyyyMMdd")) / 10000)
 
         ' Item(5) fills the life-story box. Columns are taken by position, so they must keep their
         ' order in tblMan.

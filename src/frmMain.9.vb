@@ -29,8 +29,8 @@ Partial Public Class frmMain
         Else 'כל עוד לא בוצע ביטול
 
             SourceFile = ShemTmuna ' copy from cd/location
-            ' "hh" is a 12-hour clock, so 02:07:09 and 14:07:09 both give "02-07-09".
-            ShaaNow = Format(Now, "hh-mm-ss")
+            ' "HH" is a 24-hour clock, so 02:07:09 and 14:07:09 give "02-07-09" and "14-07-09".
+            ShaaNow = Format(Now, "HH-mm-ss")
             ' Takes the last three characters as the extension. For example, "D:\p\dad.jpg" is 12
             ' characters long, so Mid starts at 10 and returns "jpg". This only yields a whole
             ' extension when it has three letters, as with the three types in the filter.
@@ -84,6 +84,8 @@ Partial Public Class frmMain
         Dim lResult As Long
 
         lResult = apiCopyFile(SourceFile, DestFile, 0)
+        ' A zero result is a failed copy: it stops the caller before the new name is saved.
+        If lResult = 0 Then Throw New System.ComponentModel.Win32Exception()
 
     End Sub
 
@@ -101,7 +103,7 @@ Partial Public Class frmMain
         Else
 
             SourceFile = ShemTmuna ' copy from cd/location
-            ShaaNow = Format(Now, "hh-mm-ss")
+            ShaaNow = Format(Now, "HH-mm-ss")
             KovetzExtension = Mid(SourceFile, Len(SourceFile) - 2, 3)
             ShemKovetzChadash = "pic" & ManId & DatePart("yyyy", Now) & DatePart("m", Now) & DatePart("d", Now) & ShaaNow & "." & KovetzExtension
             ShemTmuna = ShemKovetzChadash
@@ -138,7 +140,7 @@ Partial Public Class frmMain
         Else
 
             SourceFile = ShemTmuna ' copy from cd/location
-            ShaaNow = Format(Now, "hh-mm-ss")
+            ShaaNow = Format(Now, "HH-mm-ss")
             KovetzExtension = Mid(SourceFile, Len(SourceFile) - 2, 3)
             ShemKovetzChadash = "pic" & ManId & DatePart("yyyy", Now) & DatePart("m", Now) & DatePart("d", Now) & ShaaNow & "." & KovetzExtension
             ShemTmuna = ShemKovetzChadash
@@ -175,7 +177,7 @@ Partial Public Class frmMain
         Else
 
             SourceFile = ShemTmuna ' copy from cd/location
-            ShaaNow = Format(Now, "hh-mm-ss")
+            ShaaNow = Format(Now, "HH-mm-ss")
             KovetzExtension = Mid(SourceFile, Len(SourceFile) - 2, 3)
             ShemKovetzChadash = "pic" & ManId & DatePart("yyyy", Now) & DatePart("m", Now) & DatePart("d", Now) & ShaaNow & "." & KovetzExtension
             ShemTmuna = ShemKovetzChadash
@@ -212,7 +214,7 @@ Partial Public Class frmMain
         Else
 
             SourceFile = ShemTmuna ' copy from cd/location
-            ShaaNow = Format(Now, "hh-mm-ss")
+            ShaaNow = Format(Now, "HH-mm-ss")
             KovetzExtension = Mid(SourceFile, Len(SourceFile) - 2, 3)
             ShemKovetzChadash = "pic" & ManId & DatePart("yyyy", Now) & DatePart("m", Now) & DatePart("d", Now) & ShaaNow & "." & KovetzExtension
             ShemTmuna = ShemKovetzChadash
@@ -249,7 +251,7 @@ Partial Public Class frmMain
         Else
 
             SourceFile = ShemTmuna ' copy from cd/location
-            ShaaNow = Format(Now, "hh-mm-ss")
+            ShaaNow = Format(Now, "HH-mm-ss")
             KovetzExtension = Mid(SourceFile, Len(SourceFile) - 2, 3)
             ShemKovetzChadash = "pic" & ManId & DatePart("yyyy", Now) & DatePart("m", Now) & DatePart("d", Now) & ShaaNow & "." & KovetzExtension
             ShemTmuna = ShemKovetzChadash
@@ -286,7 +288,7 @@ Partial Public Class frmMain
         Else
 
             SourceFile = ShemTmuna ' copy from cd/location
-            ShaaNow = Format(Now, "hh-mm-ss")
+            ShaaNow = Format(Now, "HH-mm-ss")
             KovetzExtension = Mid(SourceFile, Len(SourceFile) - 2, 3)
             ShemKovetzChadash = "pic" & ManId & DatePart("yyyy", Now) & DatePart("m", Now) & DatePart("d", Now) & ShaaNow & "." & KovetzExtension
             ShemTmuna = ShemKovetzChadash
@@ -323,7 +325,7 @@ Partial Public Class frmMain
         Else
 
             SourceFile = ShemTmuna ' copy from cd/location
-            ShaaNow = Format(Now, "hh-mm-ss")
+            ShaaNow = Format(Now, "HH-mm-ss")
             KovetzExtension = Mid(SourceFile, Len(SourceFile) - 2, 3)
             ShemKovetzChadash = "pic" & ManId & DatePart("yyyy", Now) & DatePart("m", Now) & DatePart("d", Now) & ShaaNow & "." & KovetzExtension
             ShemTmuna = ShemKovetzChadash
@@ -360,7 +362,7 @@ Partial Public Class frmMain
         Else
 
             SourceFile = ShemTmuna ' copy from cd/location
-            ShaaNow = Format(Now, "hh-mm-ss")
+            ShaaNow = Format(Now, "HH-mm-ss")
             KovetzExtension = Mid(SourceFile, Len(SourceFile) - 2, 3)
             ShemKovetzChadash = "pic" & ManId & DatePart("yyyy", Now) & DatePart("m", Now) & DatePart("d", Now) & ShaaNow & "." & KovetzExtension
             ShemTmuna = ShemKovetzChadash

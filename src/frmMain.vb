@@ -133,5 +133,5 @@ Partial Public Class frmMain
     ''' and zero on failure. A nonzero bFailIfExists makes it fail rather than overwrite an existing
     ''' destination.
     ''' </summary>
-    Public Declare Function apiCopyFile Lib "kernel32" Alias "CopyFileA" (ByVal lpExistingFileName As String, ByVal lpNewFileName As String, ByVal bFailIfExists As Long) As Long
+    Public Declare Function apiCopyFile Lib "kernel32" Alias "CopyFileA" (ByVal lpExistingFileName As String, ByVal lpNewFileName As String, ByVal bFailIfExists As Integer) As Integer
 End Class

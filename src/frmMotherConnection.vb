@@ -79,9 +79,9 @@ Public Class frmMotherConnection
         ' Column 3 holds the sex text and column 4 the birth date.
         lblMin.Text = ds.Tables("FatherPratim").Rows(0).Item(3)
         lblBdate.Text = Format(ds.Tables("FatherPratim").Rows(0).Item(4), "dd/MM/yyyy")
-        ' DateDiff with "yyyy" counts year boundaries crossed, not full years: born 31/12/1980, on
-        ' 01/01/2000 this shows 20, not 19.
-        lblAge.Text = Int(DateDiff("yyyy", ds.Tables("FatherPratim").Rows(0).Item(4), Today.Date))
+        ' As yyyyMMdd numbers the dates differ by 10000 a year, so a birthday still to come this
+        ' year counts one less: born 31/12/2000, on 01/01/2001 it gives 0.
+        lblAge.Text = Int((Format(Today.Date, "yyyyMMdd") - Format(ds.Tables("FatherPratim").Rows(0).Item(4), "yyyyMMdd")) / 10000)
         con.Close()
 
     End Sub
@@ -183,9 +183,9 @@ Public Class frmMotherConnection
                     'שמירת האח שלי בכיוון ההפוך
                     Dim dtBack As New OleDbCommandBuilder(da)
                     Dim drBack As DataRow = ds.Tables("SaveBrother").NewRow
-                    ' Same link type, stored from the sibling back to this person.
+                    ' Stored from the sibling back to this person, typed by this person's sex.
                     drBack("ManId") = ds.Tables("SaveBrother").Rows(incDec)("ManId2")
-                    drBack("ConType") = ConType
+                    drBack("ConType") = IIf(frmRashi.lblMin.Text = "זכר", "Ach", "Achot")
                     drBack("ManId2") = ManId
                     ds.Tables("SaveBrother").Rows.Add(drBack)
                     da.Update(ds, "SaveBrother")

@@ -13,7 +13,7 @@ Partial Public Class frmRashi
     Private Sub AchPratimTmunot3() ' Procedure to display 3 famous members
         ' con must be closed on entry, because Open on an already open connection throws. Each
         ' query is bracketed by its own Open and Close, so an exception before a Close leaves con
-        ' open and makes the next Open fail.
+        ' open until the caller's Catch closes it.
         con.Open()  'open data base connection
 
         ' Clear empties every table in ds but keeps the tables, so this Fill adds only this

@@ -392,7 +392,7 @@ Partial Public Class frmRashi
 
         Me.Cursor = Cursors.WaitCursor
 
-        Dim TimeStr As String = Format(Now, "hh-mm-ss")
+        Dim TimeStr As String = Format(Now, "HH-mm-ss")
         GibuyDir = txtDirectoryDestination.Text & "\GibuyShorashim-" & DatePart("d", Date.Now) & "-" & DatePart("m", Date.Now) & "-" & DatePart("yyyy", Date.Now) & "-" & TimeStr
 
         System.IO.Directory.CreateDirectory(GibuyDir)

@@ -42,6 +42,7 @@ Partial Public Class frmRashi
             Dim NWresponse As HttpWebResponse = NWrequest.GetResponse()
             Dim NWsr As StreamReader = New StreamReader(NWresponse.GetResponseStream())
             Url = NWsr.ReadToEnd()
+            NWresponse.Close()
 
 
             Me.wbrPirsomet.Navigate(Url)

@@ -49,6 +49,7 @@ Partial Public Class frmRashi
         sResp = sUrl.GetResponse
         sRead = New IO.StreamReader(sResp.GetResponseStream)
         Dim sHTML As String = sRead.ReadToEnd
+        sResp.Close()
         Dim sCurrent As String = System.Windows.Forms.Application.ProductVersion
         lblCurrentVersion.Text = sCurrent
 
@@ -253,9 +254,9 @@ Partial Public Class frmRashi
         ' DBNull field throws on conversion to text.
         lblMin.Text = ds.Tables("Pratim").Rows(0).Item(3)
         lblBdate.Text = Format(ds.Tables("Pratim").Rows(0).Item(4), "dd/MM/yyyy")
-        ' DateDiff with "yyyy" counts year boundaries crossed, not birthdays passed. Born
-        ' 31/12/1990, on 01/01/2020 it gives 30.
-        lblAge.Text = Int(DateDiff("yyyy", ds.Tables("Pratim").Rows(0).Item(4), Date.Today))
+        ' As yyyyMMdd numbers the dates differ by 10000 a year, so a birthday still to come this
+        ' year counts one less: born 31/12/2000, on 01/01/2001 it gives 0.
+        lblAge.Text = Int((Format(Date.Today, "yyyyMMdd") - Format(ds.Tables("Pratim").Rows(0).Item(4), "yyyyMMdd")) / 10000)
         txtHistory.Text = ds.Tables("Pratim").Rows(0).Item(5)
         lblEmail.Text = ds.Tables("Pratim").Rows(0).Item(6)
         lblHebrewDate.Text = ds.Tables("Pratim").Rows(0).Item(7)
@@ -280,7 +281,7 @@ Partial Public Class frmRashi
         ErrorOption = 0 ' Errors will not be shown
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         ' Each helper opens con itself, so con must be closed when it is called. An exception in
-        ' any step skips the remaining steps with no message.
+        ' any step skips the remaining steps with no message, and con is closed for the next.
         Try
             ManId = dtgManuyList(1, rowPeresNow).Value.ToString
             lblShemChoose.Text = dtgManuyList(3, rowPeresNow).Value.ToString & " " & dtgManuyList(2, rowPeresNow).Value.ToString
@@ -293,6 +294,7 @@ Partial Public Class frmRashi
             AchimCheck()
 
         Catch ex As Exception
+            con.Close()
         End Try
         Me.Cursor = System.Windows.Forms.Cursors.Default
     End Sub
@@ -400,8 +402,8 @@ Partial Public Class frmRashi
         daPic = New OleDbDataAdapter(sqlPic, con)
         daPic.Fill(dsPic, "MainPic")
 
-        ' The first missing row throws, so the calls after it, including con.Close, are skipped.
-        ' The slots not reached keep the images they showed before.
+        ' The first missing row throws, so the calls after it, including con.Close, are skipped
+        ' until the caller's Catch closes con. The slots not reached keep their earlier images.
         HatzegMainPic()
         HatzegPic1()
         HatzegPic2()

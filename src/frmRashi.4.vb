@@ -234,9 +234,9 @@ Partial Public Class frmRashi
 
 
         SourceFile = ShemTmuna
-        ' In this format "hh" is a 12-hour hour, so 14:05:09 gives "02-05-09", the same as
+        ' In this format "HH" is a 24-hour hour, so 14:05:09 gives "14-05-09", apart from
         ' 02:05:09.
-        ShaaNow = Format(Now, "hh-mm-ss")
+        ShaaNow = Format(Now, "HH-mm-ss")
         ' The extension is taken as the last three characters, which fits the three-letter types
         ' in the filter. For example, "C:\a\b.gif" gives "gif".
         KovetzExtension = Mid(SourceFile, Len(SourceFile) - 2, 3)

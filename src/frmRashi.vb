@@ -161,7 +161,7 @@ Partial Public Class frmRashi
     ''' means the copy failed.
     ''' </summary>
     Declare Function apiCopyFile Lib "kernel32" Alias "CopyFileA" (ByVal lpExistingFileName As String, ByVal _
-        lpNewFileName As String, ByVal bFailIfExists As Long) As Long
+        lpNewFileName As String, ByVal bFailIfExists As Integer) As Integer
 
     ''' <summary>
     ''' InitializeComponent must run before any code touches the controls, because every WithEvents

@@ -68,9 +68,9 @@ Public Class frmZugConnection
         ' Columns are read by position: 3 is the sex, 4 the birth date.
         lblMin.Text = ds.Tables("zugPratim").Rows(0).Item(3)
         lblBdate.Text = Format(ds.Tables("zugPratim").Rows(0).Item(4), "dd/MM/yyyy")
-        ' DateDiff with "yyyy" counts year boundaries crossed, not full years: born 31/12/2000, it
-        ' gives 1 on 01/01/2001.
-        lblAge.Text = Int(DateDiff("yyyy", ds.Tables("zugPratim").Rows(0).Item(4), Today.Date))
+        ' As yyyyMMdd numbers the dates differ by 10000 a year, so a birthday still to come this
+        ' year counts one less: born 31/12/2000, on 01/01/2001 it gives 0.
+        lblAge.Text = Int((Format(Today.Date, "yyyyMMdd") - Format(ds.Tables("zugPratim").Rows(0).Item(4), "yyyyMMdd")) / 10000)
         con.Close()
     End Sub
 

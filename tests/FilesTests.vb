@@ -34,6 +34,21 @@ Public Class FilesTests
     End Sub
 
     <Fact>
+    Sub A_chosen_file_that_is_no_picture_leaves_the_next_person_shown()
+        Fresh()
+        AddPerson("כהן", "דוד", "זכר", "1980-02-02")
+        Dim main = Start()
+        Dim note = IO.Path.Combine(Folder, "note.jpg")
+        IO.File.WriteAllText(note, "no picture")
+        Using user As New User(User.File(note))
+            main.btnPicMain.PerformClick()
+        End Using
+
+        Choose(main, "דוד")
+        Assert.Equal("02/02/1980", main.lblBdate.Text)
+    End Sub
+
+    <Fact>
     Sub Cancelling_the_picker_after_a_picture_was_set_saves_nothing()
         Fresh()
         Dim main = Start()

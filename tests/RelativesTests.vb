@@ -17,20 +17,20 @@ Public Class RelativesTests
     End Function
 
     <Fact>
-    Sub Father_link_writes_the_son_and_brother_links()
+    Sub Father_link_writes_the_son_and_sister_links()
         Fresh()
         Dim father = AddPerson("ישראלי", "אברהם", "זכר", "1970-03-10")
-        Dim brother = AddPerson("ישראלי", "דוד", "זכר", "2003-04-04")
-        Sql("INSERT INTO tblConnections (ManId, ConType, ManId2) VALUES (" & brother & ", 'Father', " & father & "), (" & father & ", 'Ben', " & brother & ")")
+        Dim sister = AddPerson("ישראלי", "רחל", "נקבה", "2004-06-06")
+        Sql("INSERT INTO tblConnections (ManId, ConType, ManId2) VALUES (" & sister & ", 'Father', " & father & "), (" & father & ", 'Bat', " & sister & ")")
         Dim main = Start()
         Choose(main, "ישראל")
 
         Link(Of Shorashim.frmFatherConnection)(main.btnFather, "ישראלי אברהם")
 
-        Assert.Equal("3 Father 2, 2 Ben 3, 1 Father 2, 2 Ben 1, 1 Ach 3, 3 Ach 1", Links())
+        Assert.Equal("3 Father 2, 2 Bat 3, 1 Father 2, 2 Ben 1, 1 Achot 3, 3 Ach 1", Links())
         Assert.Equal("ישראלי אברהם", main.lblFatherName.Text)
         Assert.False(main.btnFather.Visible)
-        Assert.Equal("ישראלי דוד", main.lblAch1.Text)
+        Assert.Equal("ישראלי רחל", main.lblAch1.Text)
     End Sub
 
     <Fact>
@@ -44,7 +44,7 @@ Public Class RelativesTests
 
         Link(Of Shorashim.frmMotherConnection)(main.btnMother, "כהן שרה")
 
-        Assert.Equal("3 Mother 2, 2 Bat 3, 1 Mother 2, 2 Ben 1, 1 Achot 3, 3 Achot 1", Links())
+        Assert.Equal("3 Mother 2, 2 Bat 3, 1 Mother 2, 2 Ben 1, 1 Achot 3, 3 Ach 1", Links())
         Assert.Equal("כהן שרה", main.lblMotherName.Text)
         Assert.Equal("ישראלי רחל", main.lblAch1.Text)
     End Sub
@@ -74,7 +74,7 @@ Public Class RelativesTests
 
         Link(Of Shorashim.frmBenConnection)(main.btnBen, "ישראלי יוסף")
 
-        Assert.Equal("1 Bat 2, 2 Father 1, 1 Ben 3, 3 Father 1, 3 Achot 2, 2 Achot 3", Links())
+        Assert.Equal("1 Bat 2, 2 Father 1, 1 Ben 3, 3 Father 1, 3 Achot 2, 2 Ach 3", Links())
         Assert.Equal({"ישראלי נועה", "ישראלי יוסף"}, {main.lblYeled1.Text, main.lblYeled2.Text})
     End Sub
 
@@ -90,7 +90,7 @@ Public Class RelativesTests
 
         Link(Of Shorashim.frmBatConnection)(main.btnBat, "ישראלי נועה")
 
-        Assert.Equal("1 Father 2, 2 Ben 1, 1 Ben 3, 3 Father 1, 1 Bat 4, 4 Father 1, 4 Ach 3, 3 Ach 4", Links())
+        Assert.Equal("1 Father 2, 2 Ben 1, 1 Ben 3, 3 Father 1, 1 Bat 4, 4 Father 1, 4 Ach 3, 3 Achot 4", Links())
         Assert.Equal({"ישראלי יוסף", "ישראלי נועה"}, {main.lblYeled1.Text, main.lblYeled2.Text})
     End Sub
 
@@ -130,6 +130,48 @@ Public Class RelativesTests
         End Using
         Assert.Equal("", Links())
         Assert.False(Shorashim.My.MyProject.Forms.frmFatherConnection.Visible)
+    End Sub
+
+    ''' <summary>A birth date whose birthday is tomorrow, so the person has lived one year less than that many.</summary>
+    Private Shared Function BornTomorrow(years As Integer) As String
+        Return Today.AddDays(1).AddYears(-years).ToString("yyyy-MM-dd")
+    End Function
+
+    ''' <summary>The age a link dialog shows for a name the user picks, before cancelling.</summary>
+    Private Shared Function AgeShown(Of T As Form)(button As Button, name As String) As String
+        Dim age = ""
+        Using user As New User(User.Dialog(Of T)(
+            Sub(dialog)
+                Dim names = CType(dialog.Controls.Find("lstMan", True)(0), ListBox)
+                names.SelectedIndex = names.Items.Cast(Of Object).ToList().FindIndex(Function(item) item.ToString() = name)
+                age = dialog.Controls.Find("lblAge", True)(0).Text
+                CType(dialog.Controls.Find("btnBitul", True)(0), Button).PerformClick()
+            End Sub), "OK")
+            button.PerformClick()
+        End Using
+        Return age
+    End Function
+
+    <Fact>
+    Sub Ages_count_only_the_birthdays_passed()
+        Fresh()
+        AddPerson("ישראלי", "אברהם", "זכר", BornTomorrow(60))
+        AddPerson("כהן", "שרה", "נקבה", BornTomorrow(58))
+        AddPerson("ישראלי", "יוסף", "זכר", BornTomorrow(10))
+        AddPerson("ישראלי", "נועה", "נקבה", BornTomorrow(8))
+        Dim main = Start()
+        Choose(main, "אברהם")
+        Assert.Equal("59", main.lblAge.Text)
+
+        Choose(main, "ישראל")
+        Assert.Equal({"59", "57", "57", "9", "7", "9", "7"}, {
+            AgeShown(Of Shorashim.frmFatherConnection)(main.btnFather, "ישראלי אברהם"),
+            AgeShown(Of Shorashim.frmMotherConnection)(main.btnMother, "כהן שרה"),
+            AgeShown(Of Shorashim.frmZugConnection)(main.btnZug, "כהן שרה"),
+            AgeShown(Of Shorashim.frmAchConnection)(main.btnAch, "ישראלי יוסף"),
+            AgeShown(Of Shorashim.frmAchotConnection)(main.btnAchot, "ישראלי נועה"),
+            AgeShown(Of Shorashim.frmBenConnection)(main.btnBen, "ישראלי יוסף"),
+            AgeShown(Of Shorashim.frmBatConnection)(main.btnBat, "ישראלי נועה")})
     End Sub
 
     ''' <summary>The first person with a father, a mother, a spouse, a son, a daughter, a brother and a sister.</summary>
