@@ -7,7 +7,7 @@ Partial Public Class frmMain
     ''' their tblPics row with PicType 'Main'. Both queries share one DataSet, and the Clear before
     ''' the picture query also drops the achDetails rows just read, so the labels must be set before
     ''' that second block begins. If a step raises an exception, the slots before it stay filled,
-    ''' the later ones are not touched, and con is left open.
+    ''' the later ones are not touched, and con is left open for the selection handler to close.
     ''' </summary>
     Private Sub achPratimTmunot6()
         'connect to db

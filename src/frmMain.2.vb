@@ -114,17 +114,23 @@ Partial Public Class frmMain
         'gets ID of wierd man
         Variables.ManId = lstMan.SelectedItem.myid
 
-        'shows man's details
-        Call HaalePratim()
-        ' FatherCheck, MotherCheck and ZugCheck read Variables.ManId, so it must be assigned
-        ' before these calls. Each lookup clears the shared DataSet, so no lookup can rely on
-        ' tables filled by an earlier one.
-        Call HaaleTmunot()
-        Call FatherCheck()
-        Call MotherCheck()
-        Call ZugCheck()
-        Call YeladimCheck()
-        Call AchimCheck()
+        ' Each lookup opens con itself; when one throws before its Close, con is closed here so
+        ' that the next selection can open it.
+        Try
+            'shows man's details
+            Call HaalePratim()
+            ' FatherCheck, MotherCheck and ZugCheck read Variables.ManId, so it must be assigned
+            ' before these calls. Each lookup clears the shared DataSet, so no lookup can rely on
+            ' tables filled by an earlier one.
+            Call HaaleTmunot()
+            Call FatherCheck()
+            Call MotherCheck()
+            Call ZugCheck()
+            Call YeladimCheck()
+            Call AchimCheck()
+        Finally
+            con.Close()
+        End Try
 
         Me.Cursor = Cursors.Default
 

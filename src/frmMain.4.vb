@@ -54,7 +54,7 @@ Partial Public Class frmMain
         con.Close()
         ' Open throws on a connection that is already open, so each Open here depends on the Close
         ' just before it. If any step throws, the later Close is never reached and the connection
-        ' stays open.
+        ' stays open until the selection handler closes it.
         con.Open()
         ds.Clear()
         ' Only the row marked as the main photo is wanted. There is no ORDER BY, so if several

@@ -9,7 +9,7 @@ Partial Public Class frmMain
     ''' Loads the ten children in order, from YeledManId1 to YeledManId10. Each child needs a tblMan
     ''' row and at least one 'Main' row in tblPics. Nothing here catches errors, so the first child
     ''' that fails stops the method there. The later children are then left unfilled and the
-    ''' connection is left open.
+    ''' connection is left open for the selection handler to close.
     ''' </summary>
     Private Sub YeledPratimTmunot10()
 
@@ -525,20 +525,23 @@ Partial Public Class frmMain
 
         ' These read rows 0 to 10, so the person needs at least 11 picture rows. With fewer, the
         ' first missing row throws and the boxes after it keep their old pictures.
-        HatzegMainPic()
-        HatzegPic1()
-        HatzegPic2()
-        HatzegPic3()
-        HatzegPic4()
-        HatzegPic5()
-        HatzegPic6()
-        HatzegPic7()
-        HatzegPic8()
-        HatzegPic9()
-        HatzegPic10()
-        ' By now Fill has finished. The Hatzeg methods read only dsPic and the picture files, not
-        ' the connection.
-        con.Close()
+        Try
+            HatzegMainPic()
+            HatzegPic1()
+            HatzegPic2()
+            HatzegPic3()
+            HatzegPic4()
+            HatzegPic5()
+            HatzegPic6()
+            HatzegPic7()
+            HatzegPic8()
+            HatzegPic9()
+            HatzegPic10()
+        Finally
+            ' By now Fill has finished. The Hatzeg methods read only dsPic and the picture files,
+            ' not the connection, which is closed even when a picture fails to load.
+            con.Close()
+        End Try
     End Sub
 
 #Region "Pratim"
