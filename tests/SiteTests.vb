@@ -8,8 +8,6 @@ Public Class SiteTests
     Private site As Net.Sockets.TcpListener
 
     Sub New()
-        ' The program leaves its responses open; one run makes two requests, the tests many.
-        Net.ServicePointManager.DefaultConnectionLimit = 100
         Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:" & Port)
     End Sub
 
