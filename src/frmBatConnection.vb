@@ -31,10 +31,11 @@ Public Class frmBatConnection
         con.Open()
         ds.Clear()
         ' Only women other than the edited person and born after the birth date shown on frmRashi
-        ' are listed. The label text is dropped between # marks as an Access date literal, so it
-        ' must be in a format the database reads as a date.
-        sql = "SELECT * FROM tblMan WHERE (Manid <> " & ManId & ") AND (Zachar = 'נקבה') AND (Bdate > #" & frmRashi.lblBdate.Text & "#) ORDER BY Lname,Fname"
+        ' are listed. The label text is read as a date in the user's settings and passed as a
+        ' date parameter.
+        sql = "SELECT * FROM tblMan WHERE (Manid <> " & ManId & ") AND (Zachar = 'נקבה') AND (Bdate > ?) ORDER BY Lname,Fname"
         da = New OleDb.OleDbDataAdapter(sql, con)
+        da.SelectCommand.Parameters.AddWithValue("Bdate", CDate(frmRashi.lblBdate.Text))
         da.Fill(ds, "BenName")
         MaxRows = ds.Tables("BenName").Rows.Count
         incDec = 0

@@ -28,10 +28,11 @@ Public Class frmFatherConnection
         con.Open()
         ds.Clear()
         ' Candidates exclude the current person, must be male, and must be born before the date
-        ' shown on frmRashi, which is pasted in as a # date literal. With no candidates the form
+        ' shown on frmRashi, which is passed as a date parameter. With no candidates the form
         ' shows a message and closes.
-        sql = "SELECT * FROM tblMan WHERE (Manid <> " & ManId & ") AND (Zachar = 'זכר') AND (Bdate < #" & frmRashi.lblBdate.Text & "#) ORDER BY Lname,Fname"
+        sql = "SELECT * FROM tblMan WHERE (Manid <> " & ManId & ") AND (Zachar = 'זכר') AND (Bdate < ?) ORDER BY Lname,Fname"
         da = New OleDbDataAdapter(sql, con)
+        da.SelectCommand.Parameters.AddWithValue("Bdate", CDate(frmRashi.lblBdate.Text))
         da.Fill(ds, "FatherName")
         MaxRows = ds.Tables("FatherName").Rows.Count
         incDec = 0

@@ -27,9 +27,9 @@ Partial Public Class frmMain
             ' "jpg". This fits all three filter types, each of which has a three-letter extension.
             KovetzExtension = Mid(SourceFile, Len(SourceFile) - 2, 3)
             ' The name is "pic", then the person id, year, month, day and the "HH-mm-ss" time,
-            ' then the extension. Month and day have no leading zeros, and HH is the 24-hour
+            ' then the extension. Month and day take two digits each, and HH is the 24-hour
             ' clock.
-            ShemKovetzChadash = "pic" & Variables.ManId & DatePart("yyyy", Now) & DatePart("m", Now) & DatePart("d", Now) & ShaaNow & "." & KovetzExtension
+            ShemKovetzChadash = "pic" & Variables.ManId & DatePart("yyyy", Now) & Format(Now, "MMdd") & ShaaNow & "." & KovetzExtension
             ' From here on ShemTmuna holds the new file name, not the chosen path. That name is
             ' what gets stored in the slot's row.
             ShemTmuna = ShemKovetzChadash
@@ -75,7 +75,7 @@ Partial Public Class frmMain
             SourceFile = ShemTmuna
             ShaaNow = Format(Now, "HH-mm-ss")
             KovetzExtension = Mid(SourceFile, Len(SourceFile) - 2, 3)
-            ShemKovetzChadash = "pic" & Variables.ManId & DatePart("yyyy", Now) & DatePart("m", Now) & DatePart("d", Now) & ShaaNow & "." & KovetzExtension
+            ShemKovetzChadash = "pic" & Variables.ManId & DatePart("yyyy", Now) & Format(Now, "MMdd") & ShaaNow & "." & KovetzExtension
             ShemTmuna = ShemKovetzChadash
 
             DestinationFile = App_Path() & "\Pics\" & ShemKovetzChadash

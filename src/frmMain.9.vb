@@ -35,9 +35,9 @@ Partial Public Class frmMain
             ' characters long, so Mid starts at 10 and returns "jpg". This only yields a whole
             ' extension when it has three letters, as with the three types in the filter.
             KovetzExtension = Mid(SourceFile, Len(SourceFile) - 2, 3) 'פונקציה לקביעת שלוש אותיות אחרונות שמגלמות את הסיומת
-            ' Month and day are not zero-padded, so month 1 day 12 and month 11 day 2 both give
-            ' "112". Two picks by the same person in the same second get the same name.
-            ShemKovetzChadash = "pic" & ManId & DatePart("yyyy", Now) & DatePart("m", Now) & DatePart("d", Now) & ShaaNow & "." & KovetzExtension
+            ' Month and day take two digits each, so month 1 day 12 gives "0112" and month 11 day 2
+            ' "1102". Two picks by the same person in the same second get the same name.
+            ShemKovetzChadash = "pic" & ManId & DatePart("yyyy", Now) & Format(Now, "MMdd") & ShaaNow & "." & KovetzExtension
             ' From here ShemTmuna holds the bare new file name, not a path. Only this name is
             ' stored, and the folder is added again when the picture is read.
             ShemTmuna = ShemKovetzChadash
@@ -105,7 +105,7 @@ Partial Public Class frmMain
             SourceFile = ShemTmuna ' copy from cd/location
             ShaaNow = Format(Now, "HH-mm-ss")
             KovetzExtension = Mid(SourceFile, Len(SourceFile) - 2, 3)
-            ShemKovetzChadash = "pic" & ManId & DatePart("yyyy", Now) & DatePart("m", Now) & DatePart("d", Now) & ShaaNow & "." & KovetzExtension
+            ShemKovetzChadash = "pic" & ManId & DatePart("yyyy", Now) & Format(Now, "MMdd") & ShaaNow & "." & KovetzExtension
             ShemTmuna = ShemKovetzChadash
             DestinationFile = App_Path() & "\Pics\" & ShemKovetzChadash
             ' the API is used below for the file copy:
@@ -142,7 +142,7 @@ Partial Public Class frmMain
             SourceFile = ShemTmuna ' copy from cd/location
             ShaaNow = Format(Now, "HH-mm-ss")
             KovetzExtension = Mid(SourceFile, Len(SourceFile) - 2, 3)
-            ShemKovetzChadash = "pic" & ManId & DatePart("yyyy", Now) & DatePart("m", Now) & DatePart("d", Now) & ShaaNow & "." & KovetzExtension
+            ShemKovetzChadash = "pic" & ManId & DatePart("yyyy", Now) & Format(Now, "MMdd") & ShaaNow & "." & KovetzExtension
             ShemTmuna = ShemKovetzChadash
             DestinationFile = App_Path() & "\Pics\" & ShemKovetzChadash
             ' the API is used below for the file copy:
@@ -179,7 +179,7 @@ Partial Public Class frmMain
             SourceFile = ShemTmuna ' copy from cd/location
             ShaaNow = Format(Now, "HH-mm-ss")
             KovetzExtension = Mid(SourceFile, Len(SourceFile) - 2, 3)
-            ShemKovetzChadash = "pic" & ManId & DatePart("yyyy", Now) & DatePart("m", Now) & DatePart("d", Now) & ShaaNow & "." & KovetzExtension
+            ShemKovetzChadash = "pic" & ManId & DatePart("yyyy", Now) & Format(Now, "MMdd") & ShaaNow & "." & KovetzExtension
             ShemTmuna = ShemKovetzChadash
             DestinationFile = App_Path() & "\Pics\" & ShemKovetzChadash
             ' the API is used below for the file copy:
@@ -216,7 +216,7 @@ Partial Public Class frmMain
             SourceFile = ShemTmuna ' copy from cd/location
             ShaaNow = Format(Now, "HH-mm-ss")
             KovetzExtension = Mid(SourceFile, Len(SourceFile) - 2, 3)
-            ShemKovetzChadash = "pic" & ManId & DatePart("yyyy", Now) & DatePart("m", Now) & DatePart("d", Now) & ShaaNow & "." & KovetzExtension
+            ShemKovetzChadash = "pic" & ManId & DatePart("yyyy", Now) & Format(Now, "MMdd") & ShaaNow & "." & KovetzExtension
             ShemTmuna = ShemKovetzChadash
             DestinationFile = App_Path() & "\Pics\" & ShemKovetzChadash
             ' the API is used below for the file copy:
@@ -253,7 +253,7 @@ Partial Public Class frmMain
             SourceFile = ShemTmuna ' copy from cd/location
             ShaaNow = Format(Now, "HH-mm-ss")
             KovetzExtension = Mid(SourceFile, Len(SourceFile) - 2, 3)
-            ShemKovetzChadash = "pic" & ManId & DatePart("yyyy", Now) & DatePart("m", Now) & DatePart("d", Now) & ShaaNow & "." & KovetzExtension
+            ShemKovetzChadash = "pic" & ManId & DatePart("yyyy", Now) & Format(Now, "MMdd") & ShaaNow & "." & KovetzExtension
             ShemTmuna = ShemKovetzChadash
             DestinationFile = App_Path() & "\Pics\" & ShemKovetzChadash
             ' the API is used below for the file copy:
@@ -290,7 +290,7 @@ Partial Public Class frmMain
             SourceFile = ShemTmuna ' copy from cd/location
             ShaaNow = Format(Now, "HH-mm-ss")
             KovetzExtension = Mid(SourceFile, Len(SourceFile) - 2, 3)
-            ShemKovetzChadash = "pic" & ManId & DatePart("yyyy", Now) & DatePart("m", Now) & DatePart("d", Now) & ShaaNow & "." & KovetzExtension
+            ShemKovetzChadash = "pic" & ManId & DatePart("yyyy", Now) & Format(Now, "MMdd") & ShaaNow & "." & KovetzExtension
             ShemTmuna = ShemKovetzChadash
             DestinationFile = App_Path() & "\Pics\" & ShemKovetzChadash
             ' the API is used below for the file copy:
@@ -327,7 +327,7 @@ Partial Public Class frmMain
             SourceFile = ShemTmuna ' copy from cd/location
             ShaaNow = Format(Now, "HH-mm-ss")
             KovetzExtension = Mid(SourceFile, Len(SourceFile) - 2, 3)
-            ShemKovetzChadash = "pic" & ManId & DatePart("yyyy", Now) & DatePart("m", Now) & DatePart("d", Now) & ShaaNow & "." & KovetzExtension
+            ShemKovetzChadash = "pic" & ManId & DatePart("yyyy", Now) & Format(Now, "MMdd") & ShaaNow & "." & KovetzExtension
             ShemTmuna = ShemKovetzChadash
             DestinationFile = App_Path() & "\Pics\" & ShemKovetzChadash
             ' the API is used below for the file copy:
@@ -364,7 +364,7 @@ Partial Public Class frmMain
             SourceFile = ShemTmuna ' copy from cd/location
             ShaaNow = Format(Now, "HH-mm-ss")
             KovetzExtension = Mid(SourceFile, Len(SourceFile) - 2, 3)
-            ShemKovetzChadash = "pic" & ManId & DatePart("yyyy", Now) & DatePart("m", Now) & DatePart("d", Now) & ShaaNow & "." & KovetzExtension
+            ShemKovetzChadash = "pic" & ManId & DatePart("yyyy", Now) & Format(Now, "MMdd") & ShaaNow & "." & KovetzExtension
             ShemTmuna = ShemKovetzChadash
             DestinationFile = App_Path() & "\Pics\" & ShemKovetzChadash
             ' the API is used below for the file copy:

@@ -32,11 +32,12 @@ Public Class frmMotherConnection
         con.Open()
         ds.Clear()
         ' Lists only women born before the person shown on frmRashi, excluding that person.
-        Me.sql = "SELECT * FROM tblMan WHERE (Manid <> ?) AND (Zachar = 'נקבה') AND (Bdate < #" & frmRashi.lblBdate.Text & "#) ORDER BY Lname,Fname"
+        Me.sql = "SELECT * FROM tblMan WHERE (Manid <> ?) AND (Zachar = 'נקבה') AND (Bdate < ?) ORDER BY Lname,Fname"
         da = New OleDbDataAdapter(sql, con)
         ' OleDb binds ? placeholders by position, not by name, so parameters must be added in
         ' placeholder order.
         da.SelectCommand.Parameters.AddWithValue("@ManId", ManId)
+        da.SelectCommand.Parameters.AddWithValue("@Bdate", CDate(frmRashi.lblBdate.Text))
         da.Fill(ds, "FatherName")
         Me.MaxRows = ds.Tables("FatherName").Rows.Count
         Me.incDec = 0

@@ -240,10 +240,10 @@ Partial Public Class frmRashi
         ' The extension is taken as the last three characters, which fits the three-letter types
         ' in the filter. For example, "C:\a\b.gif" gives "gif".
         KovetzExtension = Mid(SourceFile, Len(SourceFile) - 2, 3)
-        ' The new name is "pic", then ManId, then the year, month and day numbers with no zero
-        ' padding, then the time and the extension. Two copies for the same person within one
-        ' second get the same name.
-        ShemKovetzChadash = "pic" & ManId & DatePart("yyyy", Now) & DatePart("m", Now) & DatePart("d", Now) & ShaaNow & "." & KovetzExtension
+        ' The new name is "pic", then ManId, then the year and the two-digit month and day, then
+        ' the time and the extension. Two copies for the same person within one second get the
+        ' same name.
+        ShemKovetzChadash = "pic" & ManId & DatePart("yyyy", Now) & Format(Now, "MMdd") & ShaaNow & "." & KovetzExtension
         ShemTmuna = ShemKovetzChadash
         ' This is the same Pics folder under the program path that pictures are loaded from.
         DestinationFile = App_Path() & "\Pics\" & ShemKovetzChadash

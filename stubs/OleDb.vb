@@ -3,7 +3,7 @@
 ' members that the forms call; declared here, they bind ahead of System.Data's own. The work is
 ' handed on to SQLite through Mono.Data.Sqlite: the file named by Data Source is an SQLite database,
 ' made from the script beside it (same name, ending .sql) when it is missing. Jet's SQL is read as
-' Jet reads it: ? parameters by position, #date# literals month first, datepart('m', column).
+' Jet reads it: ? parameters by position, datepart('m', column).
 Namespace Global.System.Data.OleDb
 
     Public Class OleDbConnection
@@ -62,17 +62,9 @@ Namespace Global.System.Data.OleDb
             Parameters = New OleDbParameterCollection(Engine)
         End Sub
 
-        ''' <summary>Jet's date literals and datepart('m', ...) in SQLite's words.</summary>
+        ''' <summary>Jet's datepart('m', ...) in SQLite's words.</summary>
         Friend Shared Function FromJet(sql As String) As String
-            sql = Text.RegularExpressions.Regex.Replace(sql, "datepart\('m',\s*([^)]*)\)", "CAST(strftime('%m',$1) AS INTEGER)", Text.RegularExpressions.RegexOptions.IgnoreCase)
-            Return Text.RegularExpressions.Regex.Replace(sql, "#([^#]*)#", Function(m) "'" & JetDate(m.Groups(1).Value).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "'")
-        End Function
-
-        ''' <summary>Jet reads a date literal month first, and day first only where month first is no date.</summary>
-        Private Shared Function JetDate(text As String) As Date
-            Dim d As Date
-            If Date.TryParseExact(text.Trim(), "M/d/yyyy", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, d) Then Return d
-            Return Date.ParseExact(text.Trim(), "d/M/yyyy", Globalization.CultureInfo.InvariantCulture)
+            Return Text.RegularExpressions.Regex.Replace(sql, "datepart\('m',\s*([^)]*)\)", "CAST(strftime('%m',$1) AS INTEGER)", Text.RegularExpressions.RegexOptions.IgnoreCase)
         End Function
     End Class
 

@@ -237,7 +237,7 @@ Public Class RelativesTests
     End Function
 
     <Fact>
-    Sub A_father_is_born_before_the_person_by_the_date_as_Jet_reads_it()
+    Sub A_father_is_born_before_the_person()
         Fresh()
         AddPerson("כהן", "אהרן", "זכר", "1985-06-01")
         AddPerson("כהן", "משה", "זכר", "1985-12-20")
@@ -246,11 +246,10 @@ Public Class RelativesTests
         AddPerson("לוי", "יעל", "נקבה", "1990-03-05")
         Dim main = Start()
 
-        ' 15/12/1985 is no date month first, so Jet reads it day first.
         Choose(main, "מרים")
         Assert.Equal("כהן אהרן", FathersListed(main))
-        ' 05/03/1990 is read month first, as 3 May 1990.
+        ' 05/03/1990 is 5 March, before נתן's 1 April.
         Choose(main, "יעל")
-        Assert.Equal("כהן אהרן, כהן משה, כהן נתן", FathersListed(main))
+        Assert.Equal("כהן אהרן, כהן משה", FathersListed(main))
     End Sub
 End Class
