@@ -2,12 +2,17 @@
 Public Class RelativesTests
     Inherits ProgramTest
 
+    ''' <summary>Clicks a name in a link dialog's list.</summary>
+    Private Shared Sub Pick(dialog As Form, name As String)
+        Dim names = CType(dialog.Controls.Find("lstMan", True)(0), ListBox)
+        names.SelectedIndex = names.Items.Cast(Of Object).ToList().FindIndex(Function(item) item.ToString() = name)
+    End Sub
+
     ''' <summary>Presses a link button of frmRashi, picks a name in the dialog and saves, as a user does.</summary>
     Private Shared Function Link(Of T As Form)(button As Button, name As String) As List(Of String)
         Using user As New User(User.Dialog(Of T)(
             Sub(dialog)
-                Dim names = CType(dialog.Controls.Find("lstMan", True)(0), ListBox)
-                names.SelectedIndex = names.Items.Cast(Of Object).ToList().FindIndex(Function(item) item.ToString() = name)
+                Pick(dialog, name)
                 CType(dialog.Controls.Find("btnSave", True)(0), Button).PerformClick()
             End Sub), "OK")
             button.PerformClick()
@@ -142,8 +147,7 @@ Public Class RelativesTests
         Dim age = ""
         Using user As New User(User.Dialog(Of T)(
             Sub(dialog)
-                Dim names = CType(dialog.Controls.Find("lstMan", True)(0), ListBox)
-                names.SelectedIndex = names.Items.Cast(Of Object).ToList().FindIndex(Function(item) item.ToString() = name)
+                Pick(dialog, name)
                 age = dialog.Controls.Find("lblAge", True)(0).Text
                 CType(dialog.Controls.Find("btnBitul", True)(0), Button).PerformClick()
             End Sub), "OK")
