@@ -44,9 +44,9 @@ Public Class frmFatherConnection
             lstMan.Items.Clear()
             For incDec = 0 To MaxRows - 1
 
-                ManIdFather = CType(ds.Tables("FatherName").Rows(incDec).Item(0), Integer)
-                Lname = CType(ds.Tables("FatherName").Rows(incDec).Item(1), String)
-                Fname = CType(ds.Tables("FatherName").Rows(incDec).Item(2), String)
+                ManIdFather = ds.Tables("FatherName").Rows(incDec).Item(0)
+                Lname = ds.Tables("FatherName").Rows(incDec).Item(1)
+                Fname = ds.Tables("FatherName").Rows(incDec).Item(2)
 
                 lstMan.Items.Add(New MyList(Lname + " " + Fname, ManIdFather))
             Next
@@ -71,11 +71,11 @@ Public Class frmFatherConnection
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "FatherPratim")
         ' Item(3) and Item(4) are read by position, so this depends on the column order of tblMan.
-        lblMin.Text = CType(ds.Tables("FatherPratim").Rows(0).Item(3), String)
+        lblMin.Text = ds.Tables("FatherPratim").Rows(0).Item(3)
         lblBdate.Text = Format(ds.Tables("FatherPratim").Rows(0).Item(4), "dd/MM/yyyy")
         ' As yyyyMMdd numbers the dates differ by 10000 a year, so a birthday still to come this
         ' year counts one less: born 31/12/2000, on 01/01/2001 it gives 0.
-        lblAge.Text = CType(Int((Format(Today.Date, "yyyyMMdd") - Format(ds.Tables("FatherPratim").Rows(0).Item(4), "yyyyMMdd")) / 10000), String)
+        lblAge.Text = Int((Format(Today.Date, "yyyyMMdd") - Format(ds.Tables("FatherPratim").Rows(0).Item(4), "yyyyMMdd")) / 10000)
         con.Close()
     End Sub
 
@@ -92,7 +92,7 @@ Public Class frmFatherConnection
         Dim cb As New OleDbCommandBuilder(da)
         NewRow = ds.Tables("SaveFatherMan").NewRow
         NewRow(1) = ManId
-        NewRow(2) = ("Father")
+        NewRow(2) = "Father"
         NewRow(3) = ManIdFather
         ds.Tables("SaveFatherMan").Rows.Add(NewRow)
         da.Update(ds, "SaveFatherMan")
@@ -107,9 +107,9 @@ Public Class frmFatherConnection
         ' person's sex.
         NewRow(1) = ManIdFather
         If frmRashi.lblMin.Text = "זכר" Then
-            NewRow(2) = ("Ben")
+            NewRow(2) = "Ben"
         Else
-            NewRow(2) = ("Bat")
+            NewRow(2) = "Bat"
         End If
 
         NewRow(3) = ManId
@@ -133,14 +133,14 @@ Public Class frmFatherConnection
                 NewRow("ManId") = ManId
 
                 If ds.Tables("SaveBrother").Rows(n).Item("ConType") = "Ben" Then
-                    NewRow("ConType") = ("Ach")
+                    NewRow("ConType") = "Ach"
                 End If
                 If ds.Tables("SaveBrother").Rows(n).Item("ConType") = "Bat" Then
-                    NewRow("ConType") = ("Achot")
+                    NewRow("ConType") = "Achot"
                 End If
                 ' A row whose type is not Ben or Bat still has a null ConType and is never saved.
                 If IsDBNull(NewRow("ConType")) Then Continue For
-                ConType = CType(NewRow("ConType"), String)
+                ConType = NewRow("ConType")
 
                 NewRow("ManId2") = ds.Tables("SaveBrother").Rows(n).Item("ManId2")
 

@@ -18,7 +18,7 @@ Partial Public Class frmMain
         ' Clear empties the rows of every table in ds but keeps the tables, so the Fill below adds
         ' only this child's rows.
         ds.Clear()
-        sql = "SELECT * FROM tblMan WHERE ManId = " & CInt(YeledManId1)
+        sql = "SELECT * FROM tblMan WHERE ManId = " & YeledManId1
         da = New OleDbDataAdapter(sql, con)
         ' The first Fill creates a table named "YeledDetails" and later Fills reuse it, which is
         ' why the table is read by that name below.
@@ -48,7 +48,7 @@ Partial Public Class frmMain
         ' and Rows(0) below would pick that child's photo.
         ds.Clear()
         ' Only rows whose PicType is exactly 'Main' count as the child's photo.
-        sql = "SELECT * FROM tblPics WHERE (ManId = " & CInt(YeledManId1) & ") AND (PicType = 'Main')"
+        sql = "SELECT * FROM tblPics WHERE (ManId = " & YeledManId1 & ") AND (PicType = 'Main')"
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "YeledPicture")
 
@@ -76,7 +76,7 @@ Partial Public Class frmMain
         '-- start of picture of Man 2
         con.Open()
         ds.Clear()
-        sql = "SELECT * FROM tblMan WHERE ManId = " & CInt(YeledManId2)
+        sql = "SELECT * FROM tblMan WHERE ManId = " & YeledManId2
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "YeledDetails")
 
@@ -96,7 +96,7 @@ Partial Public Class frmMain
         ' Clearing here also empties "YeledDetails", which does no harm because child 2's name and
         ' date are already on the labels.
         ds.Clear()
-        sql = "SELECT * FROM tblPics WHERE (ManId = " & CInt(YeledManId2) & ") AND (PicType = 'Main')"
+        sql = "SELECT * FROM tblPics WHERE (ManId = " & YeledManId2 & ") AND (PicType = 'Main')"
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "YeledPicture")
 
@@ -116,7 +116,7 @@ Partial Public Class frmMain
         '-- start of picture of Man 3
         con.Open()
         ds.Clear()
-        sql = "SELECT * FROM tblMan WHERE ManId = " & CInt(YeledManId3)
+        sql = "SELECT * FROM tblMan WHERE ManId = " & YeledManId3
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "YeledDetails")
 
@@ -134,7 +134,7 @@ Partial Public Class frmMain
         '-- start of picture of Man 3
         con.Open()
         ds.Clear()
-        sql = "SELECT * FROM tblPics WHERE (ManId = " & CInt(YeledManId3) & ") AND (PicType = 'Main')"
+        sql = "SELECT * FROM tblPics WHERE (ManId = " & YeledManId3 & ") AND (PicType = 'Main')"
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "YeledPicture")
 
@@ -153,7 +153,7 @@ Partial Public Class frmMain
         '-- start of picture of Man 4
         con.Open()
         ds.Clear()
-        sql = "SELECT * FROM tblMan WHERE ManId = " & CInt(YeledManId4)
+        sql = "SELECT * FROM tblMan WHERE ManId = " & YeledManId4
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "YeledDetails")
 
@@ -171,7 +171,7 @@ Partial Public Class frmMain
         '-- start of picture of Man 4
         con.Open()
         ds.Clear()
-        sql = "SELECT * FROM tblPics WHERE (ManId = " & CInt(YeledManId4) & ") AND (PicType = 'Main')"
+        sql = "SELECT * FROM tblPics WHERE (ManId = " & YeledManId4 & ") AND (PicType = 'Main')"
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "YeledPicture")
 
@@ -191,7 +191,7 @@ Partial Public Class frmMain
         '-- start of picture of Man 5
         con.Open()
         ds.Clear()
-        sql = "SELECT * FROM tblMan WHERE ManId = " & CInt(YeledManId5)
+        sql = "SELECT * FROM tblMan WHERE ManId = " & YeledManId5
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "YeledDetails")
 
@@ -209,7 +209,7 @@ Partial Public Class frmMain
         '-- start of picture of Man 5
         con.Open()
         ds.Clear()
-        sql = "SELECT * FROM tblPics WHERE (ManId = " & CInt(YeledManId5) & ") AND (PicType = 'Main')"
+        sql = "SELECT * FROM tblPics WHERE (ManId = " & YeledManId5 & ") AND (PicType = 'Main')"
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "YeledPicture")
 
@@ -231,7 +231,7 @@ Partial Public Class frmMain
         ' This is the last slot this sub fills. lblYeled7, lblBdateYeled7 and picYeled7 keep
         ' whatever they showed before.
         ds.Clear()
-        sql = "SELECT * FROM tblMan WHERE ManId = " & CInt(YeledManId6)
+        sql = "SELECT * FROM tblMan WHERE ManId = " & YeledManId6
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "YeledDetails")
 
@@ -249,7 +249,7 @@ Partial Public Class frmMain
         '-- start of picture of Man 6
         con.Open()
         ds.Clear()
-        sql = "SELECT * FROM tblPics WHERE (ManId = " & CInt(YeledManId6) & ") AND (PicType = 'Main')"
+        sql = "SELECT * FROM tblPics WHERE (ManId = " & YeledManId6 & ") AND (PicType = 'Main')"
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "YeledPicture")
 
@@ -287,7 +287,7 @@ Partial Public Class frmMain
         ' Children are filled in order, so a throw for one child leaves the earlier slots already
         ' shown.
         ds.Clear()
-        sql = "SELECT * FROM tblMan WHERE ManId = " & CInt(YeledManId1)
+        sql = "SELECT * FROM tblMan WHERE ManId = " & YeledManId1
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "YeledDetails")
 
@@ -307,7 +307,7 @@ Partial Public Class frmMain
         ' The Clear is needed for the same reason as in YeledPratimTmunot6: Rows(0) must come from
         ' this child's picture query.
         ds.Clear()
-        sql = "SELECT * FROM tblPics WHERE (ManId = " & CInt(YeledManId1) & ") AND (PicType = 'Main')"
+        sql = "SELECT * FROM tblPics WHERE (ManId = " & YeledManId1 & ") AND (PicType = 'Main')"
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "YeledPicture")
 
@@ -328,7 +328,7 @@ Partial Public Class frmMain
         '-- start of picture of Man 2
         con.Open()
         ds.Clear()
-        sql = "SELECT * FROM tblMan WHERE ManId = " & CInt(YeledManId2)
+        sql = "SELECT * FROM tblMan WHERE ManId = " & YeledManId2
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "YeledDetails")
 
@@ -346,7 +346,7 @@ Partial Public Class frmMain
         '-- start of picture of Man 2
         con.Open()
         ds.Clear()
-        sql = "SELECT * FROM tblPics WHERE (ManId = " & CInt(YeledManId2) & ") AND (PicType = 'Main')"
+        sql = "SELECT * FROM tblPics WHERE (ManId = " & YeledManId2 & ") AND (PicType = 'Main')"
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "YeledPicture")
 
@@ -366,7 +366,7 @@ Partial Public Class frmMain
         '-- start of picture of Man 3
         con.Open()
         ds.Clear()
-        sql = "SELECT * FROM tblMan WHERE ManId = " & CInt(YeledManId3)
+        sql = "SELECT * FROM tblMan WHERE ManId = " & YeledManId3
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "YeledDetails")
 
@@ -384,7 +384,7 @@ Partial Public Class frmMain
         '-- start of picture of Man 3
         con.Open()
         ds.Clear()
-        sql = "SELECT * FROM tblPics WHERE (ManId = " & CInt(YeledManId3) & ") AND (PicType = 'Main')"
+        sql = "SELECT * FROM tblPics WHERE (ManId = " & YeledManId3 & ") AND (PicType = 'Main')"
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "YeledPicture")
 
@@ -403,7 +403,7 @@ Partial Public Class frmMain
         '-- start of picture of Man 4
         con.Open()
         ds.Clear()
-        sql = "SELECT * FROM tblMan WHERE ManId = " & CInt(YeledManId4)
+        sql = "SELECT * FROM tblMan WHERE ManId = " & YeledManId4
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "YeledDetails")
 
@@ -421,7 +421,7 @@ Partial Public Class frmMain
         '-- start of picture of Man 4
         con.Open()
         ds.Clear()
-        sql = "SELECT * FROM tblPics WHERE (ManId = " & CInt(YeledManId4) & ") AND (PicType = 'Main')"
+        sql = "SELECT * FROM tblPics WHERE (ManId = " & YeledManId4 & ") AND (PicType = 'Main')"
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "YeledPicture")
 
@@ -441,7 +441,7 @@ Partial Public Class frmMain
         '-- start of picture of Man 5
         con.Open()
         ds.Clear()
-        sql = "SELECT * FROM tblMan WHERE ManId = " & CInt(YeledManId5)
+        sql = "SELECT * FROM tblMan WHERE ManId = " & YeledManId5
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "YeledDetails")
 
@@ -459,7 +459,7 @@ Partial Public Class frmMain
         '-- start of picture of Man 5
         con.Open()
         ds.Clear()
-        sql = "SELECT * FROM tblPics WHERE (ManId = " & CInt(YeledManId5) & ") AND (PicType = 'Main')"
+        sql = "SELECT * FROM tblPics WHERE (ManId = " & YeledManId5 & ") AND (PicType = 'Main')"
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "YeledPicture")
 
@@ -479,7 +479,7 @@ Partial Public Class frmMain
         '-- start of picture of Man 6
         con.Open()
         ds.Clear()
-        sql = "SELECT * FROM tblMan WHERE ManId = " & CInt(YeledManId6)
+        sql = "SELECT * FROM tblMan WHERE ManId = " & YeledManId6
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "YeledDetails")
 
@@ -497,7 +497,7 @@ Partial Public Class frmMain
         '-- start of picture of Man 6
         con.Open()
         ds.Clear()
-        sql = "SELECT * FROM tblPics WHERE (ManId = " & CInt(YeledManId6) & ") AND (PicType = 'Main')"
+        sql = "SELECT * FROM tblPics WHERE (ManId = " & YeledManId6 & ") AND (PicType = 'Main')"
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "YeledPicture")
 
@@ -518,7 +518,7 @@ Partial Public Class frmMain
         con.Open()
         ' Slot 7 is filled only by this sub.
         ds.Clear()
-        sql = "SELECT * FROM tblMan WHERE ManId = " & CInt(YeledManId7)
+        sql = "SELECT * FROM tblMan WHERE ManId = " & YeledManId7
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "YeledDetails")
 
@@ -536,7 +536,7 @@ Partial Public Class frmMain
         '-- start of picture of Man 7
         con.Open()
         ds.Clear()
-        sql = "SELECT * FROM tblPics WHERE (ManId = " & CInt(YeledManId7) & ") AND (PicType = 'Main')"
+        sql = "SELECT * FROM tblPics WHERE (ManId = " & YeledManId7 & ") AND (PicType = 'Main')"
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "YeledPicture")
 

@@ -20,7 +20,7 @@ Partial Public Class frmMain
         da.Fill(ds, "achDetails")
         ' Each AchManId must match at least one tblMan row. With one match, Count is 1 and MaxRows
         ' is 0, which is that row. With duplicates, the last returned row is shown.
-        MaxRows = CInt(ds.Tables("achDetails").Rows.Count)
+        MaxRows = ds.Tables("achDetails").Rows.Count
         MaxRows = MaxRows - 1
         ' Columns 1 and 2 are joined with one space to give the displayed name, and column 4
         ' supplies the birth date. The click handlers rebuild the list text from these two labels.
@@ -36,13 +36,13 @@ Partial Public Class frmMain
         sql = "SELECT * FROM tblPics WHERE (ManId = " & AchManId1 & ") AND (PicType = 'Main')"
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "achPicture")
-        MaxRows = CInt(ds.Tables("achPicture").Rows.Count)
+        MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
         ' The picture uses row 0, not MaxRows, so each sibling needs at least one 'Main' row in
         ' tblPics. When several exist, the first returned one is shown. The path is App_Path()
         ' plus "\pics\" plus the file name in column 4, for example App_Path() & "\pics\" &
         ' "a.jpg".
-        picAch1.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(CInt(0)).Item(4))
+        picAch1.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
         ' Zoom scales the photo to fit the box and keeps its aspect ratio.
         picAch1.SizeMode = PictureBoxSizeMode.Zoom
         ' The picture is shown only after Load has run, so a slot whose load fails mid-way shows
@@ -55,7 +55,7 @@ Partial Public Class frmMain
         sql = "SELECT * FROM tblMan WHERE ManId = " & AchManId2
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "achDetails")
-        MaxRows = CInt(ds.Tables("achDetails").Rows.Count)
+        MaxRows = ds.Tables("achDetails").Rows.Count
         MaxRows = MaxRows - 1
         lblAch2.Text = ds.Tables("achDetails").Rows(MaxRows).Item(1) & " " & ds.Tables("achDetails").Rows(MaxRows).Item(2)
         lblBdateAch2.Visible = True
@@ -67,9 +67,9 @@ Partial Public Class frmMain
         sql = "SELECT * FROM tblPics WHERE (ManId = " & AchManId2 & ") AND (PicType = 'Main')"
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "achPicture")
-        MaxRows = CInt(ds.Tables("achPicture").Rows.Count)
+        MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch2.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(CInt(0)).Item(4))
+        picAch2.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch2.SizeMode = PictureBoxSizeMode.Zoom
         picAch2.Visible = True
         con.Close()
@@ -79,7 +79,7 @@ Partial Public Class frmMain
         sql = "SELECT * FROM tblMan WHERE ManId = " & AchManId3
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "achDetails")
-        MaxRows = CInt(ds.Tables("achDetails").Rows.Count)
+        MaxRows = ds.Tables("achDetails").Rows.Count
         MaxRows = MaxRows - 1
         lblAch3.Text = ds.Tables("achDetails").Rows(MaxRows).Item(1) & " " & ds.Tables("achDetails").Rows(MaxRows).Item(2)
         lblBdateAch3.Visible = True
@@ -91,9 +91,9 @@ Partial Public Class frmMain
         sql = "SELECT * FROM tblPics WHERE (ManId = " & AchManId3 & ") AND (PicType = 'Main')"
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "achPicture")
-        MaxRows = CInt(ds.Tables("achPicture").Rows.Count)
+        MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch3.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(CInt(0)).Item(4))
+        picAch3.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch3.SizeMode = PictureBoxSizeMode.Zoom
         picAch3.Visible = True
         con.Close()
@@ -103,7 +103,7 @@ Partial Public Class frmMain
         sql = "SELECT * FROM tblMan WHERE ManId = " & AchManId4
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "achDetails")
-        MaxRows = CInt(ds.Tables("achDetails").Rows.Count)
+        MaxRows = ds.Tables("achDetails").Rows.Count
         MaxRows = MaxRows - 1
         lblAch4.Text = ds.Tables("achDetails").Rows(MaxRows).Item(1) & " " & ds.Tables("achDetails").Rows(MaxRows).Item(2)
         lblBdateAch4.Visible = True
@@ -115,9 +115,9 @@ Partial Public Class frmMain
         sql = "SELECT * FROM tblPics WHERE (ManId = " & AchManId4 & ") AND (PicType = 'Main')"
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "achPicture")
-        MaxRows = CInt(ds.Tables("achPicture").Rows.Count)
+        MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch4.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(CInt(0)).Item(4))
+        picAch4.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch4.SizeMode = PictureBoxSizeMode.Zoom
         picAch4.Visible = True
         con.Close()
@@ -127,7 +127,7 @@ Partial Public Class frmMain
         sql = "SELECT * FROM tblMan WHERE ManId = " & AchManId5
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "achDetails")
-        MaxRows = CInt(ds.Tables("achDetails").Rows.Count)
+        MaxRows = ds.Tables("achDetails").Rows.Count
         MaxRows = MaxRows - 1
         lblAch5.Text = ds.Tables("achDetails").Rows(MaxRows).Item(1) & " " & ds.Tables("achDetails").Rows(MaxRows).Item(2)
         lblBdateAch5.Visible = True
@@ -139,9 +139,9 @@ Partial Public Class frmMain
         sql = "SELECT * FROM tblPics WHERE (ManId = " & AchManId5 & ") AND (PicType = 'Main')"
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "achPicture")
-        MaxRows = CInt(ds.Tables("achPicture").Rows.Count)
+        MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch5.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(CInt(0)).Item(4))
+        picAch5.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch5.SizeMode = PictureBoxSizeMode.Zoom
         picAch5.Visible = True
         con.Close()
@@ -151,7 +151,7 @@ Partial Public Class frmMain
         sql = "SELECT * FROM tblMan WHERE ManId = " & AchManId6
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "achDetails")
-        MaxRows = CInt(ds.Tables("achDetails").Rows.Count)
+        MaxRows = ds.Tables("achDetails").Rows.Count
         MaxRows = MaxRows - 1
         lblAch6.Text = ds.Tables("achDetails").Rows(MaxRows).Item(1) & " " & ds.Tables("achDetails").Rows(MaxRows).Item(2)
         lblBdateAch6.Visible = True
@@ -163,9 +163,9 @@ Partial Public Class frmMain
         sql = "SELECT * FROM tblPics WHERE (ManId = " & AchManId6 & ") AND (PicType = 'Main')"
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "achPicture")
-        MaxRows = CInt(ds.Tables("achPicture").Rows.Count)
+        MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch6.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(CInt(0)).Item(4))
+        picAch6.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch6.SizeMode = PictureBoxSizeMode.Zoom
         picAch6.Visible = True
         con.Close()
@@ -175,7 +175,7 @@ Partial Public Class frmMain
         sql = "SELECT * FROM tblMan WHERE ManId = " & AchManId7
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "achDetails")
-        MaxRows = CInt(ds.Tables("achDetails").Rows.Count)
+        MaxRows = ds.Tables("achDetails").Rows.Count
         MaxRows = MaxRows - 1
         lblAch7.Text = ds.Tables("achDetails").Rows(MaxRows).Item(1) & " " & ds.Tables("achDetails").Rows(MaxRows).Item(2)
         lblBdateAch7.Visible = True
@@ -187,9 +187,9 @@ Partial Public Class frmMain
         sql = "SELECT * FROM tblPics WHERE (ManId = " & AchManId7 & ") AND (PicType = 'Main')"
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "achPicture")
-        MaxRows = CInt(ds.Tables("achPicture").Rows.Count)
+        MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch7.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(CInt(0)).Item(4))
+        picAch7.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch7.SizeMode = PictureBoxSizeMode.Zoom
         picAch7.Visible = True
         con.Close()
@@ -199,7 +199,7 @@ Partial Public Class frmMain
         sql = "SELECT * FROM tblMan WHERE ManId = " & AchManId8
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "achDetails")
-        MaxRows = CInt(ds.Tables("achDetails").Rows.Count)
+        MaxRows = ds.Tables("achDetails").Rows.Count
         MaxRows = MaxRows - 1
         lblAch8.Text = ds.Tables("achDetails").Rows(MaxRows).Item(1) & " " & ds.Tables("achDetails").Rows(MaxRows).Item(2)
         lblBdateAch8.Visible = True
@@ -211,9 +211,9 @@ Partial Public Class frmMain
         sql = "SELECT * FROM tblPics WHERE (ManId = " & AchManId8 & ") AND (PicType = 'Main')"
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "achPicture")
-        MaxRows = CInt(ds.Tables("achPicture").Rows.Count)
+        MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch8.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(CInt(0)).Item(4))
+        picAch8.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch8.SizeMode = PictureBoxSizeMode.Zoom
         picAch8.Visible = True
         con.Close()
@@ -223,7 +223,7 @@ Partial Public Class frmMain
         sql = "SELECT * FROM tblMan WHERE ManId = " & AchManId9
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "achDetails")
-        MaxRows = CInt(ds.Tables("achDetails").Rows.Count)
+        MaxRows = ds.Tables("achDetails").Rows.Count
         MaxRows = MaxRows - 1
         lblAch9.Text = ds.Tables("achDetails").Rows(MaxRows).Item(1) & " " & ds.Tables("achDetails").Rows(MaxRows).Item(2)
         lblBdateAch9.Visible = True
@@ -235,9 +235,9 @@ Partial Public Class frmMain
         sql = "SELECT * FROM tblPics WHERE (ManId = " & AchManId9 & ") AND (PicType = 'Main')"
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "achPicture")
-        MaxRows = CInt(ds.Tables("achPicture").Rows.Count)
+        MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch9.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(CInt(0)).Item(4))
+        picAch9.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch9.SizeMode = PictureBoxSizeMode.Zoom
         picAch9.Visible = True
         con.Close()
@@ -247,7 +247,7 @@ Partial Public Class frmMain
         sql = "SELECT * FROM tblMan WHERE ManId = " & AchManId10
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "achDetails")
-        MaxRows = CInt(ds.Tables("achDetails").Rows.Count)
+        MaxRows = ds.Tables("achDetails").Rows.Count
         MaxRows = MaxRows - 1
         lblAch10.Text = ds.Tables("achDetails").Rows(MaxRows).Item(1) & " " & ds.Tables("achDetails").Rows(MaxRows).Item(2)
         lblBdateAch10.Visible = True
@@ -259,9 +259,9 @@ Partial Public Class frmMain
         sql = "SELECT * FROM tblPics WHERE (ManId = " & AchManId10 & ") AND (PicType = 'Main')"
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "achPicture")
-        MaxRows = CInt(ds.Tables("achPicture").Rows.Count)
+        MaxRows = ds.Tables("achPicture").Rows.Count
         MaxRows = MaxRows - 1
-        picAch10.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(CInt(0)).Item(4))
+        picAch10.Load(App_Path() & "\pics\" & ds.Tables("achPicture").Rows(0).Item(4))
         picAch10.SizeMode = PictureBoxSizeMode.Zoom
         picAch10.Visible = True
         con.Close()
@@ -318,19 +318,18 @@ Partial Public Class frmMain
         ' With a single entry in the list, deletion is refused. The message asks the user to add
         ' another person first.
         If lstMan.Items.Count = 1 Then
-            ' MsgBoxRight aligns the text to the right. The values are added as integers to
-            ' combine the style flags.
+            ' MsgBoxRight aligns the text to the right.
             MsgBox("Unable to delete it" & vbNewLine & "Have to add new contact, and then delete the existing relationship",
-                   CInt(MsgBoxStyle.MsgBoxRight) + CInt(MsgBoxStyle.Critical), "Error")
+                   MsgBoxStyle.MsgBoxRight + MsgBoxStyle.Critical, "Error")
         Else
             ' The prompt names the selected list entry, lstMan.Text, so the user sees which person
             ' will be removed. MsgBoxRtlReading lays the dialog out right to left.
             Dim X As Long = MsgBox("Warning" & vbNewLine & vbNewLine & "This action will delete:" & vbNewLine & lstMan.Text &
                                    vbNewLine & vbNewLine & "from database" & vbNewLine & vbNewLine & "Are you sure?",
-                                   CInt(MsgBoxStyle.YesNo) + CInt(MsgBoxStyle.MsgBoxRight) + CInt(MsgBoxStyle.MsgBoxRtlReading) +
-                                       CInt(MsgBoxStyle.Critical), "Delete")
-            ' 6 is MsgBoxResult.Yes, so only a Yes answer goes on to delete.
-            If X = 6 Then
+                                   MsgBoxStyle.YesNo + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading +
+                                       MsgBoxStyle.Critical, "Delete")
+            ' Only a Yes answer goes on to delete.
+            If X = vbYes Then
 
                 '//Delete Pics//
                 con.Open()

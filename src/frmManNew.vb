@@ -311,10 +311,9 @@ Public Class frmManNew
 
     Sub HafochLoazi()
         Dim s = LoaziToHeb(New Date(Shana, Chodesh, Yom))
-        ' The day arrives as text and is matched against numeric cases, so each comparison relies
-        ' on Visual Basic converting between the two; HebrewCalendar days run from 1 to 30.
-        Select Case s(2).ToString
-            Case CInt(1)
+        ' HebrewCalendar days run from 1 to 30.
+        Select Case s(2)
+            Case 1
                 Ivri = "א"
             Case 2
                 Ivri = "ב"
@@ -385,7 +384,7 @@ Public Class frmManNew
         ' months after Adar I are taken one lower, so that both Adars read Adar. The day letters
         ' from above get the month name appended.
         If New HebrewCalendar().IsLeapYear(s(0)) AndAlso s(1) > 6 Then s(1) -= 1
-        Select Case s(1).ToString
+        Select Case s(1)
             Case 1
                 Ivri = Ivri & " בתשרי"
             Case 2

@@ -280,7 +280,7 @@ Partial Public Class frmRashi
         'Unit To find
         Dim iRows As Integer = 0
         Me.Cursor = Cursors.WaitCursor
-        For iRows = 0 To CInt(dtgManuyList.RowCount - 1)
+        For iRows = 0 To dtgManuyList.RowCount - 1
             If dtgManuyList.Rows(iRows).Cells(1).Value = AchManId1 Then
                 dtgManuyList.CurrentCell = dtgManuyList.Rows(iRows).Cells(2)
                 dtgManuyList.Select()
@@ -293,7 +293,7 @@ Partial Public Class frmRashi
         'Unit To find
         Dim iRows As Integer = 0
         Me.Cursor = Cursors.WaitCursor
-        For iRows = 0 To CInt(dtgManuyList.RowCount - 1)
+        For iRows = 0 To dtgManuyList.RowCount - 1
             If dtgManuyList.Rows(iRows).Cells(1).Value = AchManId2 Then
                 dtgManuyList.CurrentCell = dtgManuyList.Rows(iRows).Cells(2)
                 dtgManuyList.Select()
@@ -305,7 +305,7 @@ Partial Public Class frmRashi
     Private Sub picAch3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picAch3.Click
         'Unit To find
         Dim iRows As Integer = 0
-        For iRows = 0 To CInt(dtgManuyList.RowCount - 1)
+        For iRows = 0 To dtgManuyList.RowCount - 1
             If dtgManuyList.Rows(iRows).Cells(1).Value = AchManId3 Then
                 dtgManuyList.CurrentCell = dtgManuyList.Rows(iRows).Cells(2)
                 dtgManuyList.Select()
@@ -316,7 +316,7 @@ Partial Public Class frmRashi
     Private Sub picAch4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picAch4.Click
         'Unit To find
         Dim iRows As Integer = 0
-        For iRows = 0 To CInt(dtgManuyList.RowCount - 1)
+        For iRows = 0 To dtgManuyList.RowCount - 1
             If dtgManuyList.Rows(iRows).Cells(1).Value = AchManId4 Then
                 dtgManuyList.CurrentCell = dtgManuyList.Rows(iRows).Cells(2)
                 dtgManuyList.Select()
@@ -327,7 +327,7 @@ Partial Public Class frmRashi
     Private Sub picAch5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picAch5.Click
         'Unit To find
         Dim iRows As Integer = 0
-        For iRows = 0 To CInt(dtgManuyList.RowCount - 1)
+        For iRows = 0 To dtgManuyList.RowCount - 1
             If dtgManuyList.Rows(iRows).Cells(1).Value = AchManId5 Then
                 dtgManuyList.CurrentCell = dtgManuyList.Rows(iRows).Cells(2)
                 dtgManuyList.Select()
@@ -338,7 +338,7 @@ Partial Public Class frmRashi
     Private Sub picAch6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picAch6.Click
         'Unit To find
         Dim iRows As Integer = 0
-        For iRows = 0 To CInt(dtgManuyList.RowCount - 1)
+        For iRows = 0 To dtgManuyList.RowCount - 1
             If dtgManuyList.Rows(iRows).Cells(1).Value = AchManId6 Then
                 dtgManuyList.CurrentCell = dtgManuyList.Rows(iRows).Cells(2)
                 dtgManuyList.Select()
@@ -349,7 +349,7 @@ Partial Public Class frmRashi
     Private Sub picAch7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picAch7.Click
         'Unit To find
         Dim iRows As Integer = 0
-        For iRows = 0 To CInt(dtgManuyList.RowCount - 1)
+        For iRows = 0 To dtgManuyList.RowCount - 1
             If dtgManuyList.Rows(iRows).Cells(1).Value = AchManId7 Then
                 dtgManuyList.CurrentCell = dtgManuyList.Rows(iRows).Cells(2)
                 dtgManuyList.Select()
@@ -360,7 +360,7 @@ Partial Public Class frmRashi
     Private Sub picAch8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picAch8.Click
         'Unit To find
         Dim iRows As Integer = 0
-        For iRows = 0 To CInt(dtgManuyList.RowCount - 1)
+        For iRows = 0 To dtgManuyList.RowCount - 1
             If dtgManuyList.Rows(iRows).Cells(1).Value = AchManId8 Then
                 dtgManuyList.CurrentCell = dtgManuyList.Rows(iRows).Cells(2)
                 dtgManuyList.Select()
