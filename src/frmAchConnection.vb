@@ -11,7 +11,7 @@ Public Class frmAchConnection
     Dim MaxRows As Integer
     Dim Fname As String
     Dim Lname As String
-    Dim ManIdBen As Integer
+    Dim ManIdAch As Integer
 
     Dim dsKK As New DataSet
     Dim daKK As New OleDb.OleDbDataAdapter
@@ -19,7 +19,6 @@ Public Class frmAchConnection
     Dim incDecKK As Integer
     Dim MaxRowsKK As Integer
     Dim KesherKayamIndex As Byte
-    Dim BenYeshAbbaKvar As Byte
     Private Sub btnBitul_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBitul.Click
         MsgBox("לא בוצעה אף פעולה", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRtlReading, "ביטול פעולת שמירה")
         Me.Close()
@@ -37,8 +36,8 @@ Public Class frmAchConnection
         ' value. The list is sorted by last name, then first name.
         sql = "SELECT * FROM tblMan WHERE (Manid <> " & ManId & ") AND (Zachar = 'זכר') ORDER BY Lname,Fname"
         da = New OleDb.OleDbDataAdapter(sql, con)
-        da.Fill(ds, "BenName")
-        MaxRows = ds.Tables("BenName").Rows.Count
+        da.Fill(ds, "AchName")
+        MaxRows = ds.Tables("AchName").Rows.Count
         incDec = 0
 
         If MaxRows = 0 Then
@@ -51,16 +50,16 @@ Public Class frmAchConnection
         For i As Integer = 0 To MaxRows - 1 Step 1
             ' Columns are read by position (0 id, 1 last name, 2 first name), so reordering
             ' tblMan's columns breaks this.
-            ManIdBen = CInt(ds.Tables("BenName").Rows(i)(0))
-            Lname = CStr(ds.Tables("BenName").Rows(i)(1))
-            Fname = CStr(ds.Tables("BenName").Rows(i)(2))
+            ManIdAch = ds.Tables("AchName").Rows(i)(0)
+            Lname = ds.Tables("AchName").Rows(i)(1)
+            Fname = ds.Tables("AchName").Rows(i)(2)
 
             ' Reset for each candidate, because BdokKesherKayam only ever sets it to 1.
             KesherKayamIndex = 0
             BdokKesherKayam()
 
             If KesherKayamIndex = 0 Then
-                lstMan.Items.Add(New MyList(Lname & " " & Fname, ManIdBen))
+                lstMan.Items.Add(New MyList(Lname & " " & Fname, ManIdAch))
             End If
         Next
         con.Close()
@@ -77,7 +76,7 @@ L0:
     Private Sub BdokKesherKayam()
         dsKK.Clear()
         ' Only the direction from the current person to the candidate is checked.
-        sqlKK = "SELECT * FROM tblConnections WHERE (ManId = " & ManId & ") AND (ManId2 = " & ManIdBen & ")"
+        sqlKK = "SELECT * FROM tblConnections WHERE (ManId = " & ManId & ") AND (ManId2 = " & ManIdAch & ")"
         daKK = New OleDb.OleDbDataAdapter(sqlKK, con)
         daKK.Fill(dsKK, "KesherKayam")
         MaxRowsKK = dsKK.Tables("KesherKayam").Rows.Count
@@ -90,21 +89,21 @@ L0:
 
     Private Sub lstMan_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstMan.SelectedIndexChanged
         lblNameToConnect.Text = lstMan.SelectedItem.mystr
-        ManIdBen = lstMan.SelectedItem.myid()
+        ManIdAch = lstMan.SelectedItem.myid()
         HaalePratim()
     End Sub
 
     Private Sub HaalePratim()
         con.Open()
         ds.Clear()
-        sql = "SELECT * FROM tblMan WHERE ManId = " & ManIdBen
+        sql = "SELECT * FROM tblMan WHERE ManId = " & ManIdAch
         da = New OleDb.OleDbDataAdapter(sql, con)
-        da.Fill(ds, "BenPratim")
-        lblMin.Text = ds.Tables("BenPratim").Rows(0)(3)
-        lblBdate.Text = Format(ds.Tables("BenPratim").Rows(0)(4), "dd/MM/yyyy")
+        da.Fill(ds, "AchPratim")
+        lblMin.Text = ds.Tables("AchPratim").Rows(0)(3)
+        lblBdate.Text = Format(ds.Tables("AchPratim").Rows(0)(4), "dd/MM/yyyy")
         ' As yyyyMMdd numbers the dates differ by 10000 a year, so a birthday still to come this
         ' year counts one less: born 31/12/2000, on 01/01/2001 it gives 0.
-        lblAge.Text = Int((Format(Today.Date, "yyyyMMdd") - Format(ds.Tables("BenPratim").Rows(0)(4), "yyyyMMdd")) / 10000)
+        lblAge.Text = Int((Format(Today.Date, "yyyyMMdd") - Format(ds.Tables("AchPratim").Rows(0)(4), "yyyyMMdd")) / 10000)
         con.Close()
     End Sub
 
@@ -114,17 +113,17 @@ L0:
         ds.Clear()
         sql = "SELECT * FROM tblConnections"
         da = New OleDb.OleDbDataAdapter(sql, con)
-        da.Fill(ds, "SaveBenMan")
+        da.Fill(ds, "SaveAchMan")
         ' Builds the InsertCommand that da.Update uses for the added row.
         Dim cmdb1 As New OleDb.OleDbCommandBuilder(da)
-        Dim nrow As DataRow = ds.Tables("SaveBenMan").NewRow()
+        Dim nrow As DataRow = ds.Tables("SaveAchMan").NewRow()
 
         nrow.Item(1) = ManId
 
         nrow.Item(2) = "Ach"
-        nrow.Item(3) = ManIdBen
-        ds.Tables("SaveBenMan").Rows.Add(nrow)
-        da.Update(ds, "SaveBenMan")
+        nrow.Item(3) = ManIdAch
+        ds.Tables("SaveAchMan").Rows.Add(nrow)
+        da.Update(ds, "SaveAchMan")
         con.Close()
 
         con.Open()
@@ -132,11 +131,11 @@ L0:
         ds.Clear()
         sql = "SELECT * FROM tblConnections"
         da = New OleDb.OleDbDataAdapter(sql, con)
-        da.Fill(ds, "SaveBenMan")
+        da.Fill(ds, "SaveAchMan")
         Dim cmdb2 As New OleDb.OleDbCommandBuilder(da)
-        Dim nrow2 As DataRow = ds.Tables("SaveBenMan").NewRow()
+        Dim nrow2 As DataRow = ds.Tables("SaveAchMan").NewRow()
 
-        nrow2.Item(1) = ManIdBen
+        nrow2.Item(1) = ManIdAch
         ' The reverse link's type follows the current person's sex as shown on frmRashi.
         If frmRashi.lblMin.Text = "זכר" Then
             nrow2.Item(2) = "Ach"
@@ -145,8 +144,8 @@ L0:
         End If
 
         nrow2.Item(3) = ManId
-        ds.Tables("SaveBenMan").Rows.Add(nrow2)
-        da.Update(ds, "SaveBenMan")
+        ds.Tables("SaveAchMan").Rows.Add(nrow2)
+        da.Update(ds, "SaveAchMan")
         con.Close()
 
         Cursor = Cursors.Default

@@ -9,7 +9,7 @@ Public Class frmAchotConnection
     Dim MaxRows As Integer
     Dim Fname As String
     Dim Lname As String
-    Dim ManIdBen As Integer
+    Dim ManIdAchot As Integer
 
     Dim dsKK As New DataSet
     Dim daKK As New OleDbDataAdapter
@@ -18,7 +18,6 @@ Public Class frmAchotConnection
     Dim MaxRowsKK As Integer
 
     Dim KesherKayamIndex As Byte
-    Dim BenYeshAbbaKvar As Byte
 
     Private Sub btnBitul_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBitul.Click
         MsgBox("לא בוצעה אף פעולה", vbInformation + vbMsgBoxRtlReading, "ביטול פעולת שמירה")
@@ -39,9 +38,9 @@ Public Class frmAchotConnection
         Me.sql = "SELECT * FROM tblMan WHERE (Manid <> ?) AND (Zachar = 'נקבה') ORDER BY Lname,Fname"
         da = New OleDb.OleDbDataAdapter(Me.sql, con)
         Me.da.SelectCommand.Parameters.AddWithValue("Manid", ManId)
-        Me.da.Fill(ds, "BenName")
+        Me.da.Fill(ds, "AchotName")
 
-        Me.MaxRows = Me.ds.Tables("BenName").Rows.Count
+        Me.MaxRows = Me.ds.Tables("AchotName").Rows.Count
         incDec = 0
         If MaxRows = 0 Then
             MsgBox("לא ניתן למצוא שמות המתאימים להיות אחות" & vbCrLf & "יש להוסיף שם חדש מהמסך הראשי ואז לשייך אותו כאחות", MsgBoxStyle.Critical, "שגיאה")
@@ -53,16 +52,16 @@ Public Class frmAchotConnection
         lstMan.Items.Clear()
         For i As Integer = 0 To Me.MaxRows - 1
 
-            Me.ManIdBen = ds.Tables("BenName").Rows(i).Item(0)
-            Me.Lname = ds.Tables("BenName").Rows(i).Item(1)
-            Me.Fname = ds.Tables("BenName").Rows(i).Item(2)
+            Me.ManIdAchot = ds.Tables("AchotName").Rows(i).Item(0)
+            Me.Lname = ds.Tables("AchotName").Rows(i).Item(1)
+            Me.Fname = ds.Tables("AchotName").Rows(i).Item(2)
 
             KesherKayamIndex = 0
             BdokKesherKayam()
 
-            ' Only the ManId to ManIdBen direction is checked before a woman is listed.
+            ' Only the ManId to ManIdAchot direction is checked before a woman is listed.
             If KesherKayamIndex = 0 Then
-                Me.lstMan.Items.Add(New MyList(Me.Lname & " " & Me.Fname, ManIdBen))
+                Me.lstMan.Items.Add(New MyList(Me.Lname & " " & Me.Fname, ManIdAchot))
             End If
 
         Next
@@ -90,7 +89,7 @@ L0:
         ' OleDb binds "?" by position, so these parameters must be added in the order the
         ' placeholders appear.
         Me.daKK.SelectCommand.Parameters.AddWithValue("ManId", ManId)
-        Me.daKK.SelectCommand.Parameters.AddWithValue("ManId2", Me.ManIdBen)
+        Me.daKK.SelectCommand.Parameters.AddWithValue("ManId2", Me.ManIdAchot)
         Me.daKK.Fill(dsKK, "KesherKayam")
 
         Me.MaxRowsKK = Me.dsKK.Tables("KesherKayam").Rows.Count
@@ -108,7 +107,7 @@ L0:
 
     Private Sub lstMan_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstMan.SelectedIndexChanged
         lblNameToConnect.Text = lstMan.SelectedItem.mystr
-        Me.ManIdBen = lstMan.SelectedItem.myid
+        Me.ManIdAchot = lstMan.SelectedItem.myid
 
         Me.HaalePratim()
     End Sub
@@ -119,15 +118,15 @@ L0:
 
         Me.sql = "SELECT * FROM tblMan WHERE ManId = ?"
         da = New OleDb.OleDbDataAdapter(Me.sql, con)
-        Me.da.SelectCommand.Parameters.AddWithValue("ManId", Me.ManIdBen)
-        Me.da.Fill(ds, "BenPratim")
+        Me.da.SelectCommand.Parameters.AddWithValue("ManId", Me.ManIdAchot)
+        Me.da.Fill(ds, "AchotPratim")
 
-        lblMin.Text = Me.ds.Tables("BenPratim").Rows(0).Item(3)
+        lblMin.Text = Me.ds.Tables("AchotPratim").Rows(0).Item(3)
 
-        lblBdate.Text = Format(Me.ds.Tables("BenPratim").Rows(0).Item(4), "dd/MM/yyyy")
+        lblBdate.Text = Format(Me.ds.Tables("AchotPratim").Rows(0).Item(4), "dd/MM/yyyy")
         ' As yyyyMMdd numbers the dates differ by 10000 a year, so a birthday still to come this
         ' year counts one less: born 31/12/2000, on 01/01/2001 it gives 0.
-        lblAge.Text = Int((Format(Today.Date, "yyyyMMdd") - Format(Me.ds.Tables("BenPratim").Rows(0).Item(4), "yyyyMMdd")) / 10000)
+        lblAge.Text = Int((Format(Today.Date, "yyyyMMdd") - Format(Me.ds.Tables("AchotPratim").Rows(0).Item(4), "yyyyMMdd")) / 10000)
 
         Me.con.Close()
     End Sub
@@ -139,30 +138,30 @@ L0:
         Me.ds.Clear()
         Me.sql = "SELECT * FROM tblConnections"
         da = New OleDb.OleDbDataAdapter(Me.sql, con)
-        Me.da.Fill(ds, "SaveBenMan")
+        Me.da.Fill(ds, "SaveAchotMan")
         Dim cb As New OleDbCommandBuilder(Me.da)
         Dim nrow As DataRow
 
-        nrow = ds.Tables("SaveBenMan").NewRow
+        nrow = ds.Tables("SaveAchotMan").NewRow
         nrow(1) = ManId
         nrow(2) = "Achot"
 
-        nrow(3) = Me.ManIdBen
-        Me.ds.Tables("SaveBenMan").Rows.Add(nrow)
-        Me.da.Update(ds, "SaveBenMan")
+        nrow(3) = Me.ManIdAchot
+        Me.ds.Tables("SaveAchotMan").Rows.Add(nrow)
+        Me.da.Update(ds, "SaveAchotMan")
         Me.con.Close()
 
         Me.con.Open()
         Me.ds.Clear()
         Me.sql = "SELECT * FROM tblConnections"
         da = New OleDb.OleDbDataAdapter(Me.sql, con)
-        Me.da.Fill(ds, "SaveBenMan")
+        Me.da.Fill(ds, "SaveAchotMan")
         ' A command builder serves only the adapter it was given, so each new adapter needs its
         ' own to produce the INSERT.
         cb = New OleDbCommandBuilder(Me.da)
 
-        nrow = ds.Tables("SaveBenMan").NewRow
-        nrow(1) = Me.ManIdBen
+        nrow = ds.Tables("SaveAchotMan").NewRow
+        nrow(1) = Me.ManIdAchot
         ' The reverse link's type follows the current person's sex as shown on frmRashi: "זכר"
         ' gives "Ach", anything else "Achot".
         If frmRashi.lblMin.Text = "זכר" Then
@@ -172,8 +171,8 @@ L0:
         End If
         nrow(3) = ManId
 
-        Me.ds.Tables("SaveBenMan").Rows.Add(nrow)
-        Me.da.Update(ds, "SaveBenMan")
+        Me.ds.Tables("SaveAchotMan").Rows.Add(nrow)
+        Me.da.Update(ds, "SaveAchotMan")
         Me.con.Close()
 
         Me.Cursor = Cursors.Default

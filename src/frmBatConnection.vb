@@ -9,14 +9,14 @@ Public Class frmBatConnection
     Dim MaxRows As Integer
     Dim Fname As String
     Dim Lname As String
-    Dim ManIdBen As Integer
+    Dim ManIdBat As Integer
     Dim dsKK As New DataSet
     Dim daKK As New OleDbDataAdapter
     Dim sqlKK As String
     Dim incDecKK As Integer
     Dim MaxRowsKK As Integer
     Dim KesherKayamIndex As Byte
-    Dim BenYeshAbbaKvar As Byte
+    Dim BatYeshAbbaKvar As Byte
 
     Private Sub btnBitul_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBitul.Click
         MsgBox("לא בוצעה אף פעולה", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRtlReading, "ביטול פעולת שמירה")
@@ -36,8 +36,8 @@ Public Class frmBatConnection
         sql = "SELECT * FROM tblMan WHERE (Manid <> " & ManId & ") AND (Zachar = 'נקבה') AND (Bdate > ?) ORDER BY Lname,Fname"
         da = New OleDb.OleDbDataAdapter(sql, con)
         da.SelectCommand.Parameters.AddWithValue("Bdate", CDate(frmRashi.lblBdate.Text))
-        da.Fill(ds, "BenName")
-        MaxRows = ds.Tables("BenName").Rows.Count
+        da.Fill(ds, "BatName")
+        MaxRows = ds.Tables("BatName").Rows.Count
         incDec = 0
         If MaxRows = 0 Then
             MsgBox("לא ניתן למצוא שמות המתאימים להיות בת" & vbCrLf & _
@@ -50,21 +50,21 @@ Public Class frmBatConnection
         For i = 0 To MaxRows - 1
             ' Columns are read by position, so tblMan must keep ManId, Lname and Fname as its
             ' first three columns.
-            ManIdBen = ds.Tables("BenName").Rows(i)(0)
-            Lname = ds.Tables("BenName").Rows(i)(1)
-            Fname = ds.Tables("BenName").Rows(i)(2)
-            BenYeshAbbaKvar = 0
+            ManIdBat = ds.Tables("BatName").Rows(i)(0)
+            Lname = ds.Tables("BatName").Rows(i)(1)
+            Fname = ds.Tables("BatName").Rows(i)(2)
+            BatYeshAbbaKvar = 0
             ' Each check closes the connection, but Fill opens a closed connection by itself and
             ' closes it again, so later queries still run.
             BdokEimYeshLoAbbaKvar()
-            If BenYeshAbbaKvar = 1 Then
+            If BatYeshAbbaKvar = 1 Then
                 GoTo nextstep
             End If
             KesherKayamIndex = 0
             BdokKesherKayam()
             ' A woman is listed only if she has no parent link of the edited person's kind and no
             ' link from the edited person to her yet.
-            If KesherKayamIndex = 0 Then lstMan.Items.Add(New MyList(Lname & " " & Fname, ManIdBen))
+            If KesherKayamIndex = 0 Then lstMan.Items.Add(New MyList(Lname & " " & Fname, ManIdBat))
 nextstep:
         Next
         con.Close()
@@ -84,20 +84,20 @@ endproc:
         ' Father or Mother is chosen from the edited person's sex on frmRashi, the same rule the
         ' save uses.
         If frmRashi.lblMin.Text = "זכר" Then
-            sqlKK = "SELECT * FROM tblConnections WHERE (ManId = " & ManIdBen & ") AND (ConType = 'Father')"
+            sqlKK = "SELECT * FROM tblConnections WHERE (ManId = " & ManIdBat & ") AND (ConType = 'Father')"
         Else
-            sqlKK = "SELECT * FROM tblConnections WHERE (ManId = " & ManIdBen & ") AND (ConType = 'Mother')"
+            sqlKK = "SELECT * FROM tblConnections WHERE (ManId = " & ManIdBat & ") AND (ConType = 'Mother')"
         End If
         daKK = New OleDb.OleDbDataAdapter(sqlKK, con)
         daKK.Fill(dsKK, "YeshAbbaKvar")
         MaxRowsKK = dsKK.Tables("YeshAbbaKvar").Rows.Count
         incDecKK = 0
-        If MaxRowsKK > 0 Then BenYeshAbbaKvar = 1
+        If MaxRowsKK > 0 Then BatYeshAbbaKvar = 1
         con.Close()
     End Sub
     Private Sub BdokKesherKayam()
         dsKK.Clear()
-        sqlKK = "SELECT * FROM tblConnections WHERE (ManId = " & ManId & ") AND (ManId2 = " & ManIdBen & ")"
+        sqlKK = "SELECT * FROM tblConnections WHERE (ManId = " & ManId & ") AND (ManId2 = " & ManIdBat & ")"
         daKK = New OleDb.OleDbDataAdapter(sqlKK, con)
         daKK.Fill(dsKK, "KesherKayam")
         MaxRowsKK = dsKK.Tables("KesherKayam").Rows.Count
@@ -109,21 +109,21 @@ endproc:
     End Sub
     Private Sub lstMan_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstMan.SelectedIndexChanged
         lblNameToConnect.Text = lstMan.SelectedItem.mystr
-        ManIdBen = lstMan.SelectedItem.myid
+        ManIdBat = lstMan.SelectedItem.myid
         HaalePratim()
     End Sub
     Private Sub HaalePratim()
         con.Open()
         ds.Clear()
-        sql = "SELECT * FROM tblMan WHERE ManId = " & ManIdBen
+        sql = "SELECT * FROM tblMan WHERE ManId = " & ManIdBat
         da = New OleDb.OleDbDataAdapter(sql, con)
-        da.Fill(ds, "BenPratim")
+        da.Fill(ds, "BatPratim")
         ' Columns 3 and 4 of tblMan are read as sex and birth date.
-        lblMin.Text = ds.Tables("BenPratim").Rows(0)(3)
-        lblBdate.Text = Format(ds.Tables("BenPratim").Rows(0)(4), "dd/MM/yyyy")
+        lblMin.Text = ds.Tables("BatPratim").Rows(0)(3)
+        lblBdate.Text = Format(ds.Tables("BatPratim").Rows(0)(4), "dd/MM/yyyy")
         ' As yyyyMMdd numbers the dates differ by 10000 a year, so a birthday still to come this
         ' year counts one less: born 31/12/2000, on 01/01/2001 it gives 0.
-        lblAge.Text = Int((Format(Today.Date, "yyyyMMdd") - Format(ds.Tables("BenPratim").Rows(0)(4), "yyyyMMdd")) / 10000)
+        lblAge.Text = Int((Format(Today.Date, "yyyyMMdd") - Format(ds.Tables("BatPratim").Rows(0)(4), "yyyyMMdd")) / 10000)
         con.Close()
     End Sub
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
@@ -132,43 +132,42 @@ endproc:
         ds.Clear()
         sql = "SELECT * FROM tblConnections"
         da = New OleDb.OleDbDataAdapter(sql, con)
-        da.Fill(ds, "SaveBenMan")
+        da.Fill(ds, "SaveBatMan")
 
 
         ' The command builder writes the INSERT from the SELECT, and only columns 1 to 3 are set:
         ' ManId, ConType, ManId2.
         Dim dlg As New OleDbCommandBuilder(da)
         Dim newrow As DataRow
-        newrow = ds.Tables("SaveBenMan").NewRow()
+        newrow = ds.Tables("SaveBatMan").NewRow()
         newrow(1) = ManId
         newrow(2) = "Bat"
-        newrow(3) = ManIdBen
-        ds.Tables("SaveBenMan").Rows.Add(newrow)
-        da.Update(ds, "SaveBenMan")
+        newrow(3) = ManIdBat
+        ds.Tables("SaveBatMan").Rows.Add(newrow)
+        da.Update(ds, "SaveBatMan")
         ds.Clear()
         sql = "SELECT * FROM tblConnections"
         da = New OleDb.OleDbDataAdapter(sql, con)
-        da.Fill(ds, "SaveBenMan")
+        da.Fill(ds, "SaveBatMan")
 
         Dim dlg2 As New OleDbCommandBuilder(da)
         Dim newrow2 As DataRow
-        newrow2 = ds.Tables("SaveBenMan").NewRow()
-        newrow2(1) = ManIdBen
+        newrow2 = ds.Tables("SaveBatMan").NewRow()
+        newrow2(1) = ManIdBat
         If frmRashi.lblMin.Text = "זכר" Then
             newrow2(2) = "Father"
         Else
             newrow2(2) = "Mother"
         End If
         newrow2(3) = ManId
-        ds.Tables("SaveBenMan").Rows.Add(newrow2)
-        da.Update(ds, "SaveBenMan")
+        ds.Tables("SaveBatMan").Rows.Add(newrow2)
+        da.Update(ds, "SaveBatMan")
         ds.Clear()
 
-        sql = "SELECT * FROM tblConnections WHERE (ManId = " & ManId & ") AND (ManId2 <> " & ManIdBen & ") AND (ConType <> 'Zug')"
+        sql = "SELECT * FROM tblConnections WHERE (ManId = " & ManId & ") AND (ManId2 <> " & ManIdBat & ") AND (ConType <> 'Zug')"
         da = New OleDb.OleDbDataAdapter(sql, con)
         da.Fill(ds, "SaveBrother")
         MaxRows = ds.Tables("SaveBrother").Rows.Count
-        Dim lasKval As String
         If MaxRows = 0 Then
         Else
             ' MaxRows was taken before the loop, so rows added here are never revisited.
@@ -176,13 +175,12 @@ endproc:
                 Dim dlg3 As New OleDbCommandBuilder(da)
                 Dim newrow3 As DataRow
                 newrow3 = ds.Tables("SaveBrother").NewRow()
-                newrow3("ManId") = ManIdBen
+                newrow3("ManId") = ManIdBat
                 ' Sons become Ach and daughters become Achot for the new daughter, and each pair
                 ' is saved in both directions; other links (a parent, a sibling) are skipped.
                 If ds.Tables("SaveBrother").Rows(i)("ConType") = "Ben" Then newrow3("ConType") = "Ach"
                 If ds.Tables("SaveBrother").Rows(i)("ConType") = "Bat" Then newrow3("ConType") = "Achot"
                 If IsDBNull(newrow3("ConType")) Then Continue For
-                lasKval = newrow3("ConType")
                 newrow3("ManId2") = ds.Tables("SaveBrother").Rows(i)("ManId2")
                 ds.Tables("SaveBrother").Rows.Add(newrow3)
                 da.Update(ds, "SaveBrother")
@@ -192,7 +190,7 @@ endproc:
                 newrow4("ManId") = ds.Tables("SaveBrother").Rows(i)("ManId2")
                 ' The new daughter is a sister to each of them.
                 newrow4("ConType") = "Achot"
-                newrow4("ManId2") = ManIdBen
+                newrow4("ManId2") = ManIdBat
                 ds.Tables("SaveBrother").Rows.Add(newrow4)
                 da.Update(ds, "SaveBrother")
             Next

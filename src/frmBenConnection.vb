@@ -188,29 +188,27 @@ Public Class frmBenConnection
         MaxRows = ds.Tables("SaveBrother").Rows.Count
         If MaxRows = 0 Then
         Else
-            Dim handler As String
-            Dim blabla As Integer = 0
+            Dim n As Integer = 0
             ' MaxRows is read before the loop, so rows appended inside it are never visited, and
-            ' Rows(blabla) still reaches the original rows because Add appends at the end.
-            For blabla = 0 To MaxRows - 1
+            ' Rows(n) still reaches the original rows because Add appends at the end.
+            For n = 0 To MaxRows - 1
 
                 'new connection with current brother
                 'handle for new connection with current brother
                 cb = New OleDbCommandBuilder(da)
                 newRow = ds.Tables("SaveBrother").NewRow()
                 newRow.Item("ManId") = ManIdBen
-                If ds.Tables("SaveBrother").Rows(blabla).Item("ConType") = "Ben" Then
+                If ds.Tables("SaveBrother").Rows(n).Item("ConType") = "Ben" Then
                     newRow.Item("ConType") = "Ach"
                 End If
-                If ds.Tables("SaveBrother").Rows(blabla).Item("ConType") = "Bat" Then
+                If ds.Tables("SaveBrother").Rows(n).Item("ConType") = "Bat" Then
                     newRow.Item("ConType") = "Achot"
                 End If
                 ' A new row's ConType stays DBNull unless the parent's link was Ben or Bat, so
                 ' other link types get no sibling rows.
                 If IsDBNull(newRow.Item("ConType")) Then Continue For
-                handler = newRow.Item("ConType")
 
-                newRow.Item("ManId2") = ds.Tables("SaveBrother").Rows(blabla).Item("ManId2")
+                newRow.Item("ManId2") = ds.Tables("SaveBrother").Rows(n).Item("ManId2")
                 ds.Tables("SaveBrother").Rows.Add(newRow)
                 ' After Update the added row is Unchanged, so each later Update inserts only the
                 ' newest row. Each Update commits by itself, so a failure part way leaves the
@@ -219,7 +217,7 @@ Public Class frmBenConnection
                 'handle for brother's connection with new connection
                 cb = New OleDbCommandBuilder(da)
                 newRow = ds.Tables("SaveBrother").NewRow()
-                newRow.Item("ManId") = ds.Tables("SaveBrother").Rows(blabla).Item("ManId2")
+                newRow.Item("ManId") = ds.Tables("SaveBrother").Rows(n).Item("ManId2")
                 ' The new son is a brother to each of them.
                 newRow.Item("ConType") = "Ach"
                 newRow.Item("ManId2") = ManIdBen

@@ -38,15 +38,15 @@ Partial Public Class frmMain
         lstMan.Items.Clear()
 
         'builds list of wierd names
-        For Rackness = 0 To MaxRows - 1
+        For i = 0 To MaxRows - 1
             ' Variables.ManId is overwritten for every row here. After the loop it holds the last
             ' row's id until the selection handler sets it from the chosen item.
-            Variables.ManId = ds.Tables("LoadNames").Rows(Rackness)(0)
+            Variables.ManId = ds.Tables("LoadNames").Rows(i)(0)
             ' The column positions assume the SELECT * order of tblMan: 0 is the id, 1 the last
             ' name, 2 the first name and 4 the birth date. A schema change shifts all of these.
-            Lname = ds.Tables("LoadNames").Rows(Rackness)(1)
-            Fname = ds.Tables("LoadNames").Rows(Rackness)(2)
-            BirthDate = ds.Tables("LoadNames").Rows(Rackness)(4)
+            Lname = ds.Tables("LoadNames").Rows(i)(1)
+            Fname = ds.Tables("LoadNames").Rows(i)(2)
+            BirthDate = ds.Tables("LoadNames").Rows(i)(4)
             ' Each entry carries its id, so the selection handler reads myid instead of parsing
             ' the text. The text looks like "<short date> - Lname Fname", with the date in the
             ' current culture's format.
@@ -90,11 +90,11 @@ Partial Public Class frmMain
         lstBdays.Items.Clear()
 
         'builds list of wierd names of bdates
-        For Rackness = 0 To MaxRows - 1
-            Variables.ManIdBdates = ds.Tables("BdatesNames").Rows(Rackness)(0)
-            Lname = ds.Tables("BdatesNames").Rows(Rackness)(1)
-            Fname = ds.Tables("BdatesNames").Rows(Rackness)(2)
-            BirthDate = ds.Tables("BdatesNames").Rows(Rackness)(4)
+        For i = 0 To MaxRows - 1
+            Variables.ManIdBdates = ds.Tables("BdatesNames").Rows(i)(0)
+            Lname = ds.Tables("BdatesNames").Rows(i)(1)
+            Fname = ds.Tables("BdatesNames").Rows(i)(2)
+            BirthDate = ds.Tables("BdatesNames").Rows(i)(4)
             lstBdays.Items.Add(New MyList(CStr(BirthDate) & " - " & Lname & " " & Fname, Variables.ManIdBdates))
         Next
 

@@ -18,7 +18,7 @@ Public Class frmMotherConnection
 
     Dim Fname As String
     Dim Lname As String
-    Dim ManIdFather As Integer
+    Dim ManIdMother As Integer
     Private Sub btnBitul_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBitul.Click
         MsgBox("לא בוצעה אף פעולה", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRtlReading, "ביטול פעולת שמירה")
         Me.Close()
@@ -38,8 +38,8 @@ Public Class frmMotherConnection
         ' placeholder order.
         da.SelectCommand.Parameters.AddWithValue("@ManId", ManId)
         da.SelectCommand.Parameters.AddWithValue("@Bdate", CDate(frmRashi.lblBdate.Text))
-        da.Fill(ds, "FatherName")
-        Me.MaxRows = ds.Tables("FatherName").Rows.Count
+        da.Fill(ds, "MotherName")
+        Me.MaxRows = ds.Tables("MotherName").Rows.Count
         Me.incDec = 0
         If Me.MaxRows = 0 Then
             MsgBox("לא ניתן למצוא שמות המתאימים להיות אם" & vbCrLf & "יש להוסיף שם חדש מהמסך הראשי ואז לשייך אותו כאם", MsgBoxStyle.Critical, "שגיאה")
@@ -49,10 +49,10 @@ Public Class frmMotherConnection
             lstMan.Items.Clear()
             For incDec = 0 To Me.MaxRows - 1
                 ' Columns are read by position: 0 is the id, 1 Lname, 2 Fname.
-                ManIdFather = ds.Tables("FatherName").Rows(incDec).Item(0)
-                Lname = ds.Tables("FatherName").Rows(incDec).Item(1)
-                Fname = ds.Tables("FatherName").Rows(incDec).Item(2)
-                lstMan.Items.Add(New MyList(Lname & " " & Fname, ManIdFather))
+                ManIdMother = ds.Tables("MotherName").Rows(incDec).Item(0)
+                Lname = ds.Tables("MotherName").Rows(incDec).Item(1)
+                Fname = ds.Tables("MotherName").Rows(incDec).Item(2)
+                lstMan.Items.Add(New MyList(Lname & " " & Fname, ManIdMother))
             Next
             con.Close()
             ' Setting the index raises SelectedIndexChanged, which reopens con in HaalePratim, so
@@ -67,7 +67,7 @@ Public Class frmMotherConnection
    
     Private Sub lstMan_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstMan.SelectedIndexChanged
         lblNameToConnect.Text = lstMan.SelectedItem.mystr
-        ManIdFather = lstMan.SelectedItem.myid
+        ManIdMother = lstMan.SelectedItem.myid
         HaalePratim()
     End Sub
     Private Sub HaalePratim()
@@ -75,14 +75,14 @@ Public Class frmMotherConnection
         ds.Clear()
         Me.sql = "SELECT * FROM tblMan WHERE ManId = ?"
         da = New OleDbDataAdapter(sql, con)
-        da.SelectCommand.Parameters.AddWithValue("@ManId", ManIdFather)
-        da.Fill(ds, "FatherPratim")
+        da.SelectCommand.Parameters.AddWithValue("@ManId", ManIdMother)
+        da.Fill(ds, "MotherPratim")
         ' Column 3 holds the sex text and column 4 the birth date.
-        lblMin.Text = ds.Tables("FatherPratim").Rows(0).Item(3)
-        lblBdate.Text = Format(ds.Tables("FatherPratim").Rows(0).Item(4), "dd/MM/yyyy")
+        lblMin.Text = ds.Tables("MotherPratim").Rows(0).Item(3)
+        lblBdate.Text = Format(ds.Tables("MotherPratim").Rows(0).Item(4), "dd/MM/yyyy")
         ' As yyyyMMdd numbers the dates differ by 10000 a year, so a birthday still to come this
         ' year counts one less: born 31/12/2000, on 01/01/2001 it gives 0.
-        lblAge.Text = Int((Format(Today.Date, "yyyyMMdd") - Format(ds.Tables("FatherPratim").Rows(0).Item(4), "yyyyMMdd")) / 10000)
+        lblAge.Text = Int((Format(Today.Date, "yyyyMMdd") - Format(ds.Tables("MotherPratim").Rows(0).Item(4), "yyyyMMdd")) / 10000)
         con.Close()
 
     End Sub
@@ -99,16 +99,16 @@ Public Class frmMotherConnection
         Me.sql = "SELECT * FROM tblConnections"
 
         da = New OleDbDataAdapter(sql, con)
-        da.Fill(ds, "SaveFatherMan")
+        da.Fill(ds, "SaveMotherMan")
         ' The builder derives the INSERT that da.Update runs for the added row; column 0 is not
         ' set here.
         Dim dt As New OleDbCommandBuilder(da)
-        Dim dr As DataRow = ds.Tables("SaveFatherMan").NewRow
+        Dim dr As DataRow = ds.Tables("SaveMotherMan").NewRow
         dr(1) = ManId
         dr(2) = "Mother"
-        dr(3) = ManIdFather
-        ds.Tables("SaveFatherMan").Rows.Add(dr)
-        da.Update(ds, "SaveFatherMan")
+        dr(3) = ManIdMother
+        ds.Tables("SaveMotherMan").Rows.Add(dr)
+        da.Update(ds, "SaveMotherMan")
         ds.Clear()
 
         'שמירת הבן או הבת של מי שמחובר לאם
@@ -119,7 +119,7 @@ Public Class frmMotherConnection
         Dim dtBen As New OleDbCommandBuilder(da)
         Dim drBen As DataRow = ds.Tables("SaveBenMan").NewRow
         ' Reverse link from the mother; Ben or Bat follows the sex shown on frmRashi.
-        drBen(1) = ManIdFather
+        drBen(1) = ManIdMother
         If frmRashi.lblMin.Text = "זכר" Then
             drBen(2) = "Ben"
         Else
@@ -138,7 +138,7 @@ Public Class frmMotherConnection
         ' The mother's links except to this person and except Zug; link types other than Ben or
         ' Bat are skipped below.
         da = New OleDbDataAdapter(sql, con)
-        da.SelectCommand.Parameters.AddWithValue("@ManId", ManIdFather)
+        da.SelectCommand.Parameters.AddWithValue("@ManId", ManIdMother)
         da.SelectCommand.Parameters.AddWithValue("@ManId2", ManId)
         da.Fill(ds, "SaveBrother")
         Me.MaxRows = ds.Tables("SaveBrother").Rows.Count

@@ -283,7 +283,6 @@ Partial Public Class frmRashi
         ' Every arm reaches this line. For 0 rows, or more than 10, this is the only Close. For
         ' the other arms the connection is already closed, and closing it again does nothing.
         con.Close()
-        Dim ua As Integer
     End Sub
 
     Private Sub YeledPratimTmunot1()

@@ -438,7 +438,6 @@ Partial Public Class frmRashi
         ' the Select. In the other cases it is already closed, and Close on a closed connection
         ' does nothing.
         con.Close()
-        Dim ua As Integer
     End Sub 'Achimcheck
     ''' <summary>
     ''' Fills slot 1 from AchManId1: the name and birth date from tblMan, then the 'Main' picture
