@@ -1,4 +1,4 @@
-''' <summary>Jobs 14 to 18: pictures, backup, the user's e-mail and mailing a person.</summary>
+''' <summary>Pictures, backup, the user's e-mail and mailing a person.</summary>
 Public Class FilesTests
     Inherits ProgramTest
 

@@ -1,4 +1,4 @@
-''' <summary>Jobs 3 to 5: add, edit and delete a person from frmRashi's buttons.</summary>
+''' <summary>Add, edit and delete a person from frmRashi's buttons.</summary>
 Public Class PeopleTests
     Inherits ProgramTest
 

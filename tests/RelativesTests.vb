@@ -1,4 +1,4 @@
-''' <summary>Jobs 2 and 6 to 13: the link dialogs, the family shown for a person, going to a relative.</summary>
+''' <summary>The link dialogs, the family shown for a person, going to a relative.</summary>
 Public Class RelativesTests
     Inherits ProgramTest
 

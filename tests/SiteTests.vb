@@ -1,6 +1,6 @@
 ''' <summary>
-''' Jobs 19 to 23: the update check and web tabs, upgrade, remote support, the site link and the exit
-''' report. The program reaches the maker's site through its proxy, where the site's stand-in answers.
+''' The update check and web tabs, upgrade, remote support, the site link and the exit report.
+''' The program reaches the maker's site through its proxy, where the site's stand-in answers.
 ''' </summary>
 Public Class SiteTests
     Inherits ProgramTest

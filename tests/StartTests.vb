@@ -1,6 +1,6 @@
 Public Class StartTests
     Inherits ProgramTest
-    ''' <summary>Job 1 and 2: the list, this month's birthdays, the version, and the first person shown.</summary>
+    ''' <summary>The list, this month's birthdays, the version, and the first person shown.</summary>
     <Fact>
     Sub Start_lists_selects_and_shows_the_first_person()
         Fresh()
